@@ -37,6 +37,7 @@ Partial Public Class frmDbCompare
             Me.cmdSet.Enabled = False
             Me.cmdCompare.Enabled = True
             Me.cmdBuildSql.Enabled = True
+            Me.cmdSavePara.Enabled = True
 
             ' Clears the multiline result boxes from the last run. Only the form's direct child
             ' controls are visited, not controls inside containers.
@@ -119,7 +120,7 @@ Partial Public Class frmDbCompare
         End Try
     End Sub
 
-    Private Sub frmDbCompare_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmDbCompare_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
             go_Forms.Remove("frmDbCompare")
         Catch
@@ -127,7 +128,7 @@ Partial Public Class frmDbCompare
         End Try
     End Sub
 
-    Private Sub frmDbCompare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDbCompare_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             mb_Connected = False
             Me.txtSrv.Text = "(local).Northwind"

@@ -106,4 +106,20 @@ Namespace FlyTelnetLog
         End Property
     End Class
     
+    Public Delegate Sub SetComputerInfoCompletedEventHandler(ByVal sender As Object, ByVal e As SetComputerInfoCompletedEventArgs)
+    
+    Public Delegate Sub RecordLogCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    Public Delegate Sub LastLogDateCompletedEventHandler(ByVal sender As Object, ByVal e As LastLogDateCompletedEventArgs)
+    
+    Public Delegate Sub ReRecordLogCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    Public Delegate Sub RecieveLogFileCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    Public Delegate Sub RecordSuggestCompletedEventHandler(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+    
+    Public Delegate Sub VersionCompletedEventHandler(ByVal sender As Object, ByVal e As VersionCompletedEventArgs)
+    
+    Public Delegate Sub GetDocumentXmlCompletedEventHandler(ByVal sender As Object, ByVal e As GetDocumentXmlCompletedEventArgs)
+    
 End Namespace

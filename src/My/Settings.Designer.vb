@@ -53,6 +53,15 @@ Namespace My
                 Return CType(Me("DbTool_FlyTelnetLog_TelnetLog"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost:8765")>  _
+        Public ReadOnly Property HttpUrl() As String
+            Get
+                Return CType(Me("HttpUrl"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

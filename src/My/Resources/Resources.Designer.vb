@@ -91,5 +91,23 @@ Namespace My.Resources
                 Return CType(obj, Global.System.Drawing.Bitmap)
             End Get
         End Property
+        
+        '<summary>
+        '  查找类似 <client><network /><system /></client> 的本地化字符串。
+        '</summary>
+        Friend ReadOnly Property DbToolClientInfo() As String
+            Get
+                Return ResourceManager.GetString("DbToolClientInfo", resourceCulture)
+            End Get
+        End Property
+        
+        '<summary>
+        '  查找类似 <db-tree><db> 的本地化字符串。
+        '</summary>
+        Friend ReadOnly Property DbTreeXml() As String
+            Get
+                Return ResourceManager.GetString("DbTreeXml", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -26,15 +26,15 @@ Partial Public Class frmDbCompare
         Dim lo_Row As DataRow
         Dim lo_SubTable As DataRow()
 
-        ' The first table is filtered on uid 1 and the second on uid 2.
-        lo_SubTable = mo_Table1.Select("uid = 1")
+        ' Both tables are filtered on the trigger code TR.
+        lo_SubTable = mo_Table1.Select("xtype = 'TR'")
         For Each lo_Row In lo_SubTable
             li_db1 = li_db1 + 1
             ls_Temp = ls_Temp & lo_Row("name") & ","
         Next
 
 
-        lo_SubTable = mo_Table2.Select("uid = 2")
+        lo_SubTable = mo_Table2.Select("xtype = 'TR'")
         For Each lo_Row In lo_SubTable
             li_db2 = li_db2 + 1
             ' Names are wrapped in commas on both sides, so a name that is part of another (e.g.

@@ -16,7 +16,8 @@ Partial Public Class frmDbCompare
         txtHelp.Text += "[View]" + vbCrLf
         Dim ls_Same As String = ""
         Dim ls_db1, ls_db2, ls_SameTree As String
-        ls_SameTree = ""
+        ' The list starts with a line break, so every name sits between two of them.
+        ls_SameTree = vbCrLf
         ls_db1 = ""
         ls_db2 = ""
         Dim li_Count1, li_Count2, li_SameCount As Integer
@@ -26,28 +27,28 @@ Partial Public Class frmDbCompare
         Dim lo_Row As DataRow
         For Each lo_Row In mo_Table1.Select("Type = 'V'")
             li_Count1 += 1
-            ls_SameTree &= lo_Row("vname") & vbCrLf
+            ls_SameTree &= lo_Row("name") & vbCrLf
         Next
 
         For Each lo_Row In mo_Table2.Select("Type = 'V'")
             li_Count2 += 1
 
-            If InStr(1, ls_SameTree, vbCrLf & lo_Row("vname") & vbCrLf) = 0 Then
-                ls_db2 &= lo_Row("vname") & vbCrLf
+            If InStr(1, ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf) = 0 Then
+                ls_db2 &= lo_Row("name") & vbCrLf
             Else
                 li_SameCount += 1
 
-                ls_Same &= lo_Row("vname") & vbCrLf
+                ls_Same &= lo_Row("name") & vbCrLf
 
                 ' Replacing the matched name with a single vbCrLf keeps the neighbours delimited,
                 ' e.g. vbCrLf A vbCrLf B vbCrLf becomes vbCrLf B vbCrLf. Whatever stays in
                 ' ls_SameTree is the set of names found only in the first database.
-                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("vname") & vbCrLf, vbCrLf)
+                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
 
             ' This is recomputed after every row of the second database, so the value from the
             ' last row is the one shown.
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 1)
+            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
 
         ' Names are joined with "|" and followed by the total on a second line.
@@ -135,7 +136,7 @@ Partial Public Class frmDbCompare
         txtHelp.Text += "[Proc]" + vbCrLf
         Dim ls_Same As String = ""
         Dim ls_db1, ls_db2, ls_SameTree As String
-        ls_SameTree = ""
+        ls_SameTree = vbCrLf
         ls_db1 = ""
         ls_db2 = ""
         Dim li_Count1, li_Count2, li_SameCount As Integer
@@ -145,23 +146,23 @@ Partial Public Class frmDbCompare
         Dim lo_Row As DataRow
         For Each lo_Row In mo_Table1.Select("Type = 'P'")
             li_Count1 += 1
-            ls_SameTree &= lo_Row("pname") & vbCrLf
+            ls_SameTree &= lo_Row("name") & vbCrLf
 
         Next
 
         For Each lo_Row In mo_Table2.Select("Type = 'P'")
             li_Count2 += 1
 
-            If InStr(1, ls_SameTree, vbCrLf & lo_Row("pname") & vbCrLf) = 0 Then
-                ls_db2 &= lo_Row("pname") & vbCrLf
+            If InStr(1, ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf) = 0 Then
+                ls_db2 &= lo_Row("name") & vbCrLf
             Else
                 li_SameCount += 1
 
-                ls_Same &= lo_Row("pname") & vbCrLf
+                ls_Same &= lo_Row("name") & vbCrLf
 
-                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("pname") & vbCrLf, vbCrLf)
+                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 1)
+            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
 
         txtSameProc.Text = Replace(ls_Same, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_SameCount, String) + " )个"
@@ -214,7 +215,7 @@ Partial Public Class frmDbCompare
         txtHelp.Text += "[Func]" + vbCrLf
         Dim ls_Same As String = ""
         Dim ls_db1, ls_db2, ls_SameTree As String
-        ls_SameTree = ""
+        ls_SameTree = vbCrLf
         ls_db1 = ""
         ls_db2 = ""
         Dim li_Count1, li_Count2, li_SameCount As Integer
@@ -224,23 +225,23 @@ Partial Public Class frmDbCompare
         Dim lo_Row As DataRow
         For Each lo_Row In mo_Table1.Select("Type = 'FN'")
             li_Count1 += 1
-            ls_SameTree &= lo_Row("pname") & vbCrLf
+            ls_SameTree &= lo_Row("name") & vbCrLf
 
         Next
 
         For Each lo_Row In mo_Table2.Select("Type = 'FN'")
             li_Count2 += 1
 
-            If InStr(1, ls_SameTree, vbCrLf & lo_Row("pname") & vbCrLf) = 0 Then
-                ls_db2 &= lo_Row("pname") & vbCrLf
+            If InStr(1, ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf) = 0 Then
+                ls_db2 &= lo_Row("name") & vbCrLf
             Else
                 li_SameCount += 1
 
-                ls_Same &= lo_Row("pname") & vbCrLf
+                ls_Same &= lo_Row("name") & vbCrLf
 
-                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("pname") & vbCrLf, vbCrLf)
+                ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 1)
+            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
 
         txtSameFunc.Text = Replace(ls_Same, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_SameCount, String) + " )个"

@@ -17,27 +17,29 @@ Partial Public Class frmDbCompare
         Dim TmpRow1 As DataRow, TmpRow2 As DataRow
         Dim TmpI As Int32 = 0, TmpI1 As Int32 = 0, TmpI2 As Int32 = 0
 
-        sCodeString = "ТыЪРОЃОЎаСЕЩЙАЭЂЖ­ЕЫЖэФэ"
+        sCodeString = " ТыЪРОЃОЎаС"
 
         ' Collects database 1 names of tables and views, each followed by the marker string, so a
-        ' name can be found later by searching for it with markers on both sides. Views are
+        ' name can be found later by searching for it with markers on both sides; the list starts
+        ' with a space and the marker, so the first name has one before it too. Views are
         ' counted here as well as user tables.
-        For Each TmpRow1 In mo_Table1.Select("type='user_table' OR type='view'")
+        For Each TmpRow1 In mo_Table1.Select("type='U' OR type='V'")
             TmpI1 += 1
-            sCodeString &= TmpRow1("cCode") & "ТыЪРОЃОЎаС"
+            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='user_table' OR type='view'")
+        For Each TmpRow2 In mo_Table2.Select("type='U' OR type='V'")
             TmpI2 += 1
             ' InStr returns 0 when the name is absent. Names found only in database 2 go to
             ' TmpString. Names in both go to TmpName1 as a space-separated list.
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("cCode") & "ТыЪРОЃОЎаС"
+            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
             Else
                 TmpI += 1
-                TmpName1 &= TmpRow2("cCode") & " "
-                ' Each name found in both is cut out of the database 1 list and replaced by a
-                ' space, so the remainder holds only names missing from database 2.
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС", " ")
+                TmpName1 &= TmpRow2("name") & " "
+                ' Each name found in both is cut out of the database 1 list and replaced by one
+                ' marker, so its neighbours keep theirs and the remainder holds only names missing
+                ' from database 2.
+                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
@@ -108,20 +110,20 @@ Partial Public Class frmDbCompare
         Dim TmpArr() As String
         Dim Tmpdt1, Tmpdt2 As DataTable
 
-        sCodeString = "ТыЪРОЃОЎаСЕЩЙАЭЂЖ­ЕЫЖэФэ"
+        sCodeString = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='view'")
+        For Each TmpRow1 In mo_Table1.Select("type='V'")
             TmpI1 += 1
-            sCodeString &= TmpRow1("cCode") & "ТыЪРОЃОЎаС"
+            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='view'")
+        For Each TmpRow2 In mo_Table2.Select("type='V'")
             TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("cCode") & "ТыЪРОЃОЎаС"
+            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
             Else
                 TmpI += 1
-                TmpName1 &= TmpRow2("cCode") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС", " ")
+                TmpName1 &= TmpRow2("name") & " "
+                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
@@ -176,20 +178,20 @@ Partial Public Class frmDbCompare
         Dim TmpArr() As String
         Dim Tmpstring1, Tmpstring2 As String
 
-        sCodeString = "ТыЪРОЃОЎаСЕЩЙАЭЂЖ­ЕЫЖэФэ"
+        sCodeString = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='procedure'")
+        For Each TmpRow1 In mo_Table1.Select("type='P'")
             TmpI1 += 1
-            sCodeString &= TmpRow1("cCode") & "ТыЪРОЃОЎаС"
+            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='procedure'")
+        For Each TmpRow2 In mo_Table2.Select("type='P'")
             TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("cCode") & "ТыЪРОЃОЎаС"
+            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
             Else
                 TmpI += 1
-                TmpName1 &= TmpRow2("cCode") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС", " ")
+                TmpName1 &= TmpRow2("name") & " "
+                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
@@ -242,20 +244,20 @@ Partial Public Class frmDbCompare
         Dim TmpArr() As String
         Dim Tmpstring1, Tmpstring2 As String
 
-        sCodeString = "ТыЪРОЃОЎаСЕЩЙАЭЂЖ­ЕЫЖэФэ"
+        sCodeString = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='function'")
+        For Each TmpRow1 In mo_Table1.Select("type='FN'")
             TmpI1 += 1
-            sCodeString &= TmpRow1("cCode") & "ТыЪРОЃОЎаС"
+            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='function'")
+        For Each TmpRow2 In mo_Table2.Select("type='FN'")
             TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("cCode") & "ТыЪРОЃОЎаС"
+            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
             Else
                 TmpI += 1
-                TmpName1 &= TmpRow2("cCode") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("cCode") & "ТыЪРОЃОЎаС", " ")
+                TmpName1 &= TmpRow2("name") & " "
+                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 

@@ -29,31 +29,31 @@ Partial Public Class frmDbCompare
 
         Dim nDistinctCount As Int32 = 0
 
-        ' Collects the code of first-table rows with an empty NAME2, one per line, each ending in
-        ' ";".
-        For Each row As DataRow In mo_Table1.Select("NAME2=''")
+        ' Collects the names of the first table's triggers, one per line, each after a tab and
+        ' ending in ";".
+        For Each row As DataRow In mo_Table1.Select("xtype='TR'")
             ta += 1
-            tabTriggerInsertSql &= row("OBJ_CODE") & ";" & vbCrLf
+            tabTriggerInsertSql &= vbTab & row("name") & ";" & vbCrLf
         Next
 
-        For Each row As DataRow In mo_Table2.Select("")
+        For Each row As DataRow In mo_Table2.Select("xtype='TR'")
 
             tb += 1
-            ' A trigger counts as present in both when the collected code contains a tab, its name
-            ' and "_I ".
-            If InStr(1, tabTriggerInsertSql, vbTab & row("OBJ_NAME") & "_I ") = 0 Then
-                tabTriggerNames2 &= row("OBJ_NAME") & ";"
+            ' A trigger counts as present in both when the collected names contain a tab, its name
+            ' and ";".
+            If InStr(1, tabTriggerInsertSql, vbTab & row("name") & ";") = 0 Then
+                tabTriggerNames2 &= row("name") & ";"
             Else
                 nDistinctCount += 1
-                tabTriggerNames1 &= row("OBJ_NAME") & ";"
+                tabTriggerNames1 &= row("name") & ";"
                 ' Overwrites the matched marker so a repeated name in the second table cannot
                 ' match again and goes to tabTriggerNames2.
-                tabTriggerInsertSql = Replace(tabTriggerInsertSql, vbTab & row("OBJ_NAME") & "_I ", vbTab & "[DELETED]  ")
+                tabTriggerInsertSql = Replace(tabTriggerInsertSql, vbTab & row("name") & ";", vbTab & "[DELETED];")
             End If
         Next row
 
         ' Drops the first character, then reuses the buffer for changed triggers.
-        tabTriggerNames1Insert = Strings.Right(tabTriggerInsertSql, Len(tabTriggerInsertSql) - 1)
+        tabTriggerNames1Insert = Mid(tabTriggerInsertSql, 2)
         tabTriggerInsertSql = ""
 
 

@@ -107,12 +107,6 @@ Public Class TDataGridView
         ' shown unchanged.
         ldgvc_Column.DefaultCellStyle.Format = as_Format
 
-        Try
-            ao_DataGridView.Columns.Add(ldgvc_Column)
-
-        Catch ex As Exception
-        End Try
-
         Return ldgvc_Column
     End Function
 

@@ -18,8 +18,9 @@ End Module
 
 ''' <summary>
 ''' Answers the modal dialogs that open while it lives: each is recorded as "caption: text", then a
-''' message box is answered by the button named Answer, and any other dialog is handed to OnDialog,
-''' or closed when there is none. Gives up and closes all after 60 seconds.
+''' message box is answered by the button named Answer (else its first), and any other dialog is
+''' handed to OnDialog, or closed when there is none. One still open 2 seconds later is closed.
+''' Gives up and closes all after 60 seconds.
 ''' </summary>
 Friend NotInheritable Class Dialogs
     Implements IDisposable
@@ -29,7 +30,7 @@ Friend NotInheritable Class Dialogs
     Public OnDialog As Action(Of Form)
 
     Private ReadOnly mo_Timer As New Timer With {.Interval = 50}
-    Private ReadOnly mo_Seen As New HashSet(Of Form)
+    Private ReadOnly mo_Seen As New Dictionary(Of Form, DateTime)
     Private ReadOnly mo_Started As DateTime = Now
 
     Public Sub New(Optional ByVal as_Answer As String = "OK", Optional ByVal ao_OnDialog As Action(Of Form) = Nothing)
@@ -42,16 +43,18 @@ Friend NotInheritable Class Dialogs
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         Dim lb_TimedOut As Boolean = (Now - mo_Started).TotalSeconds > 60
         For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Not lo_Form.Modal OrElse Not lo_Form.Visible OrElse (mo_Seen.Contains(lo_Form) And Not lb_TimedOut) Then Continue For
-            mo_Seen.Add(lo_Form)
+            If Not lo_Form.Modal OrElse Not lo_Form.Visible Then Continue For
+            If mo_Seen.ContainsKey(lo_Form) Then
+                If lb_TimedOut Or (Now - mo_Seen(lo_Form)).TotalSeconds > 2 Then lo_Form.BeginInvoke(New Action(AddressOf lo_Form.Close))
+                Continue For
+            End If
+            mo_Seen.Add(lo_Form, Now)
             Dim lo_Message As FieldInfo = lo_Form.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Dim lo_Error As frmErrorMsg = TryCast(lo_Form, frmErrorMsg)
             Texts.Add(lo_Form.Text & ": " & If(lo_Message IsNot Nothing, CStr(lo_Message.GetValue(lo_Form)), If(lo_Error IsNot Nothing, lo_Error.ErrorMessage, "")))
             Dim lo_Answer As Action
-            If lb_TimedOut Then
-                lo_Answer = AddressOf lo_Form.Close
-            ElseIf lo_Message IsNot Nothing Then
-                lo_Answer = Sub() lo_Form.Controls.OfType(Of Button)().First(Function(lo_Button) lo_Button.Text = Answer).PerformClick()
+            If lo_Message IsNot Nothing Then
+                lo_Answer = Sub() lo_Form.Controls.OfType(Of Button)().OrderBy(Function(lo_Button) lo_Button.Text <> Answer).First().PerformClick()
             ElseIf OnDialog IsNot Nothing Then
                 lo_Answer = Sub() OnDialog(lo_Form)
             Else

@@ -1,0 +1,117 @@
+Imports Art.Base.SafeCert
+
+''' <summary>
+''' Start-up registration, logging, the update check, documents and download, against the log
+''' server stand-in that .ci/run starts; DBTOOL_LOGSERVER_DATA names its data folder.
+''' </summary>
+Public Class LogServerTests
+
+    Private ReadOnly ms_Data As String = Environment.GetEnvironmentVariable("DBTOOL_LOGSERVER_DATA")
+
+    Public Sub New()
+        Ui.Start()
+        Using lo_Dialogs As New Dialogs
+            DbTool.RecordLogonInfo(1)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationGivesIdsAndLaterEntriesReachTheServer()
+        Assert.True(DbTool.UserId > 0 And DbTool.UsingId > 0)
+        Assert.Contains(File.ReadAllLines(Path.Combine(ms_Data, "usings.txt")), Function(ls_Line) ls_Line.StartsWith(DbTool.UsingId & vbTab & DbTool.UserId & vbTab & "DbTool" & vbTab))
+        Dim ls_Mark As String = Guid.NewGuid().ToString()
+        DbTool.RecordLog("LogServerTests,Probe", "info " & ls_Mark)
+        DbTool.RecordError("LogServerTests", "Probe", "error " & ls_Mark)
+        Dim ls_Log As String = File.ReadAllText(Path.Combine(ms_Data, "log.txt"))
+        Assert.Contains(vbTab & "info " & ls_Mark, ls_Log)
+        Assert.Contains(vbTab & "Probe" & vbTab, ls_Log)
+        Assert.Contains(vbTab & "error " & ls_Mark, ls_Log)
+        Assert.Contains("error " & ls_Mark, File.ReadAllText(LocalLog("dbtool_err")))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateIsOfferedOnlyWhenANewerVersionIsHeldAndDownloads()
+        Dim ls_Update As String = Path.Combine(ms_Data, "updates", "DbTool_1001.xfu")
+        File.WriteAllText(Path.Combine(ms_Data, "updates", "DbTool_1000.xfu"), "this version")
+        Try
+            Using lo_Dialogs As New Dialogs("No")
+                DbTool.UpdateVersion()
+                Assert.Empty(lo_Dialogs.Texts)
+                File.WriteAllText(ls_Update, "newer")
+                DbTool.UpdateVersion()
+                Assert.StartsWith("提示信息: 数据库管理软件有新版本", lo_Dialogs.Texts.Single())
+            End Using
+            ' Yes downloads it; the save dialog is cancelled, so it goes to a temporary file.
+            DbTool.gs_Para = ""
+            Using lo_Dialogs As New Dialogs("Yes", Sub(lo_Form) Download(lo_Form, Nothing))
+                DbTool.UpdateVersion()
+            End Using
+            Assert.Equal("newer", File.ReadAllText(DbTool.gs_Para))
+        Finally
+            File.Delete(ls_Update)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DocumentsWindowListsTheServersFilesAndDownloadsOneWhereTheUserSays()
+        Dim lay_Content(100000) As Byte
+        Dim lo_Random As New Random(7)
+        lo_Random.NextBytes(lay_Content)
+        File.WriteAllText(Path.Combine(ms_Data, "documents", "a.txt"), "a")
+        File.WriteAllBytes(Path.Combine(ms_Data, "documents", "b.bin"), lay_Content)
+        Dim lo_Form As New frmDocument
+        lo_Form.Show()
+        Dim ld_Until As DateTime = Now.AddSeconds(10)
+        While lo_Form.ListView1.Items.Count < 2 And Now < ld_Until
+            Application.DoEvents()
+        End While
+        Assert.Equal({"a.txt", "b.bin"}, lo_Form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(lo_Item) lo_Item.Text))
+
+        Dim ls_Saved As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bin")
+        lo_Form.ListView1.FocusedItem = lo_Form.ListView1.Items(1)
+        Using lo_Dialogs As New Dialogs("OK", Sub(lo_Dialog) Download(lo_Dialog, ls_Saved))
+            GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
+                lo_Form.ListView1, New Object() {New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)})
+            Assert.Contains("文件下载---: 文件下载成功啦...", lo_Dialogs.Texts)
+        End Using
+        Assert.Equal(ls_Saved, DbTool.gs_Para)
+        Assert.Equal(lay_Content, File.ReadAllBytes(ls_Saved))
+        File.Delete(ls_Saved)
+        lo_Form.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Starts the download, then saves it as the given file, or cancels the save dialog when there
+    ''' is none. The save dialog offers the document's name with （下载） before the extension.
+    ''' </summary>
+    Private Shared Sub Download(ByVal ao_Form As Form, ByVal as_SaveAs As String)
+        Dim lo_Download As frmFileDownload = TryCast(ao_Form, frmFileDownload)
+        If lo_Download IsNot Nothing Then
+            Ui.Click(lo_Download.cmdDownload)
+        ElseIf as_SaveAs Is Nothing Then
+            ao_Form.Close()
+        Else
+            Dim lo_Name As ComboBox = ao_Form.Controls.OfType(Of ComboBox)().Single(Function(lo_Box) lo_Box.Text = "b.bin（下载）.bin")
+            lo_Name.Text = as_SaveAs
+            ao_Form.Controls.OfType(Of Button)().Single(Function(lo_Button) lo_Button.Text = "Save").PerformClick()
+        End If
+    End Sub
+
+    <Fact>
+    Public Sub LocalLogRollsOverPastFiveMegabytes()
+        Dim ls_Log As String = LocalLog("dbtool_info")
+        Dim ls_Rolled As String = LocalLog("dbtool_info" & Now.ToString("yyyyMM"))
+        File.Delete(ls_Rolled)
+        File.WriteAllText(ls_Log, New String("x"c, 5242880))
+        DbTool.RecordLog("LogServerTests,Roll", "past the size")
+        Assert.False(File.Exists(ls_Log))
+        Assert.EndsWith("past the size</log>""" & vbCrLf, File.ReadAllText(ls_Rolled))
+        File.Delete(ls_Rolled)
+    End Sub
+
+    ''' <summary>This month's local log file of the given name.</summary>
+    Private Shared Function LocalLog(ByVal as_Name As String) As String
+        Return Path.Combine(TSafeCert.GetPath(), as_Name & Now.ToString("yyyyMM") & ".log")
+    End Function
+
+End Class

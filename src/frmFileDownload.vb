@@ -35,7 +35,7 @@ Public Class frmFileDownload
         ' the worker thread.
         Me.mo_WebRequest = WebRequest.Create(Me.ms_Url)
         Dim lo_Response As WebResponse = Me.mo_WebRequest.GetResponse
-        ' Lets the worker thread update ProgressBar1 and close the form; the setting applies
+        ' The worker thread touches the form only through Invoke; this setting applies
         ' process-wide.
         Control.CheckForIllegalCrossThreadCalls = False
         Me.ProgressBar1.Maximum = lo_Response.ContentLength
@@ -44,7 +44,7 @@ Public Class frmFileDownload
         lo_Response.Close()
         Me.cmdCancel.Enabled = True
         Me.mo_Thread = New Thread(AddressOf DownloadFile)
-        ' STA is required because SetSaveFile shows SaveFileDialog on this thread.
+        ' SetSaveFile shows SaveFileDialog on the form's own thread, through Invoke.
         Me.mo_Thread.SetApartmentState(ApartmentState.STA)
         Me.mo_Thread.Start()
     End Sub
@@ -74,20 +74,20 @@ Public Class frmFileDownload
             Else
                 li_ByteBuffer += li_ActualData
                 li_RemainingBytes -= li_ActualData
-                Me.ProgressBar1.Value += li_ActualData
+                Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value += li_ActualData))
             End If
         End While
-        SetSaveFile()
+        Me.Invoke(New MethodInvoker(AddressOf SetSaveFile))
         lo_NewFileStream = New FileStream(Me.ms_File, FileMode.OpenOrCreate, FileAccess.Write)
         lo_NewFileStream.Write(byteBuffer, 0, li_ByteBuffer)
         lo_NewFileStream.Close()
         lo_ReadStream.Close()
-        Me.ProgressBar1.Value = Me.ProgressBar1.Maximum
+        Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value = Me.ProgressBar1.Maximum))
 
-        MsgBox("文件下载成功啦...", MsgBoxStyle.Information, "文件下载---")
+        Me.Invoke(New MethodInvoker(Sub() MsgBox("文件下载成功啦...", MsgBoxStyle.Information, "文件下载---")))
         gs_Para = Me.ms_File
 
-        Me.Close()
+        Me.Invoke(New MethodInvoker(AddressOf Me.Close))
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

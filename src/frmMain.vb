@@ -69,9 +69,9 @@ Public Class frmMain
 
     Private Sub mnuCondition_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCondition.Click
         Try
-            Dim lo_SqlHandle As TSqlHandle = OpenFirstDatabase()
             Dim ls_Table As String = InputBox("表名:", "多條件查詢")
             If ls_Table = "" Then Exit Sub
+            Dim lo_SqlHandle As TSqlHandle = OpenFirstDatabase()
             Dim lo_Table As DataTable = lo_SqlHandle.GetDataTableBySql("SELECT * FROM " & ls_Table & " WHERE 1=2")
             lo_SqlHandle.ClearUp()
             gs_Para = String.Join("^", lo_Table.Columns.Cast(Of DataColumn).Select(Function(lo_Column) lo_Column.ColumnName))

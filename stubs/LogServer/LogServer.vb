@@ -17,6 +17,7 @@ Module LogServer
     Private Const SoapNs As String = "http://schemas.xmlsoap.org/soap/envelope/"
 
     Private ms_Data As String
+    Private ReadOnly ms_Lock As New Object
 
     Sub Main(ByVal as_Args() As String)
         Dim ls_Port As String = If(as_Args.Length > 0, as_Args(0), "8765")
@@ -28,19 +29,30 @@ Module LogServer
         lo_Listener.Prefixes.Add("http://localhost:" & ls_Port & "/")
         lo_Listener.Start()
         Console.WriteLine("LogServer listening on http://localhost:{0}/, data in {1}", ls_Port, ms_Data)
+        ' Each request is answered on its own thread, so a client that stops reading holds up only
+        ' its own answer.
         Do
-            Dim lo_Context As HttpListenerContext = lo_Listener.GetContext()
-            Try
-                Answer(lo_Context)
-            Catch ex As Exception
-                Console.WriteLine(ex)
-                Try
-                    Send(lo_Context.Response, 500, "text/plain", Encoding.UTF8.GetBytes(ex.Message))
-                Catch
-                End Try
-            End Try
-            lo_Context.Response.Close()
+            Dim lo_Thread As New Threading.Thread(AddressOf Serve)
+            lo_Thread.IsBackground = True
+            lo_Thread.Start(lo_Listener.GetContext())
         Loop
+    End Sub
+
+    Private Sub Serve(ByVal ao_Context As Object)
+        Dim lo_Context As HttpListenerContext = ao_Context
+        Try
+            Answer(lo_Context)
+        Catch ex As Exception
+            Console.WriteLine(ex)
+            Try
+                Send(lo_Context.Response, 500, "text/plain", Encoding.UTF8.GetBytes(ex.Message))
+            Catch
+            End Try
+        End Try
+        Try
+            lo_Context.Response.Close()
+        Catch
+        End Try
     End Sub
 
     Private Sub Answer(ByVal ao_Context As HttpListenerContext)
@@ -64,21 +76,24 @@ Module LogServer
             Return
         End If
         Dim ls_Result As String
-        Select Case lo_Call.LocalName
-            Case "SetComputerInfo"
-                ls_Result = SetComputerInfo(Arg(lo_Call, "as_Content"), Arg(lo_Call, "as_SoftCode"), Arg(lo_Call, "as_Version"))
-            Case "RecordLog"
-                File.AppendAllText(Path.Combine(ms_Data, "log.txt"), String.Join(vbTab, Now.ToString("s"), Arg(lo_Call, "al_UserId"), Arg(lo_Call, "al_UsingId"), _
-                    Arg(lo_Call, "ai_Type"), Arg(lo_Call, "as_Key"), Arg(lo_Call, "as_Date"), Arg(lo_Call, "as_Content").Replace(vbCr, "\r").Replace(vbLf, "\n")) & vbLf)
-                ls_Result = Nothing
-            Case "Version"
-                ls_Result = Version(Arg(lo_Call, "as_SoftCode"), Arg(lo_Call, "as_Version"))
-            Case "GetDocumentXml"
-                ls_Result = DocumentXml()
-            Case Else
-                Fault(ao_Context.Response, "Unknown call " & lo_Call.LocalName)
-                Return
-        End Select
+        ' The data files are read and written by one call at a time.
+        SyncLock ms_Lock
+            Select Case lo_Call.LocalName
+                Case "SetComputerInfo"
+                    ls_Result = SetComputerInfo(Arg(lo_Call, "as_Content"), Arg(lo_Call, "as_SoftCode"), Arg(lo_Call, "as_Version"))
+                Case "RecordLog"
+                    File.AppendAllText(Path.Combine(ms_Data, "log.txt"), String.Join(vbTab, Now.ToString("s"), Arg(lo_Call, "al_UserId"), Arg(lo_Call, "al_UsingId"), _
+                        Arg(lo_Call, "ai_Type"), Arg(lo_Call, "as_Key"), Arg(lo_Call, "as_Date"), Arg(lo_Call, "as_Content").Replace(vbCr, "\r").Replace(vbLf, "\n")) & vbLf)
+                    ls_Result = Nothing
+                Case "Version"
+                    ls_Result = Version(Arg(lo_Call, "as_SoftCode"), Arg(lo_Call, "as_Version"))
+                Case "GetDocumentXml"
+                    ls_Result = DocumentXml()
+                Case Else
+                    Fault(ao_Context.Response, "Unknown call " & lo_Call.LocalName)
+                    Return
+            End Select
+        End SyncLock
 
         Dim lo_Answer As New StringBuilder
         Using lo_Writer As XmlWriter = XmlWriter.Create(lo_Answer, New XmlWriterSettings With {.OmitXmlDeclaration = True})

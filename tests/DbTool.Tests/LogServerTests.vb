@@ -97,6 +97,48 @@ Public Class LogServerTests
         End If
     End Sub
 
+    ''' <summary>
+    ''' Stop suspends the download's worker with its answer unread; the server still answers the
+    ''' next call at once.
+    ''' </summary>
+    <Fact>
+    Public Sub AStoppedDownloadHoldsUpNoOtherCall()
+        Dim ls_Large As String = Path.Combine(ms_Data, "documents", "large.bin")
+        Using lo_File As New FileStream(ls_Large, FileMode.Create)
+            lo_File.SetLength(64 * 1024 * 1024)
+        End Using
+        Dim lo_Form As New frmFileDownload("large.bin", "large.bin")
+        lo_Form.Show()
+        Ui.Click(lo_Form.cmdDownload)
+        Dim lo_Worker As Threading.Thread = GetType(frmFileDownload).GetField("mo_Thread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lo_Form)
+        Dim ld_Until As DateTime = Now.AddSeconds(10)
+        While lo_Form.ProgressBar1.Value = 0 And Now < ld_Until
+            Application.DoEvents()
+        End While
+        Ui.Click(lo_Form.cmdCancel)
+        ' The worker stops at its next safe point.
+        While (lo_Worker.ThreadState And Threading.ThreadState.Suspended) = 0 And Now < ld_Until
+            Application.DoEvents()
+        End While
+        Try
+            ' RecordLog on a thread of its own, so a call that hangs fails the test instead of holding it.
+            Dim ls_Mark As String = Guid.NewGuid().ToString()
+            Dim lo_Call As New Threading.Thread(Sub() DbTool.RecordLog("LogServerTests,AfterStop", ls_Mark)) With {.IsBackground = True}
+            lo_Call.Start()
+            Assert.True(lo_Call.Join(5000))
+            Assert.Contains(ls_Mark, File.ReadAllText(Path.Combine(ms_Data, "log.txt")))
+        Finally
+            ' The suspended worker would keep the test process from ending; it may still reach the
+            ' form on its way out.
+            lo_Worker.Abort()
+            While lo_Worker.IsAlive And Now < ld_Until.AddSeconds(10)
+                Application.DoEvents()
+            End While
+            lo_Form.Close()
+            File.Delete(ls_Large)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LocalLogRollsOverPastFiveMegabytes()
         Dim ls_Log As String = LocalLog("dbtool_info")

@@ -91,19 +91,19 @@ Public Class frmCondition
                     ls_Add += R.Cells(1).Value
                     Select Case R.Cells(2).Value
                         Case "="
-                            ' Numeric values go in unquoted: "12" gives " = 12", "abc" gives " =
-                            ' 'abc'".
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " = {0}", " = '{0}'")
+                            ' Values go in quoted, numbers too, so "007" stays "007" in a text
+                            ' field: "12" gives " = '12'", "abc" gives " = 'abc'".
+                            ls_Add += " = '{0}'"
                         Case "<>"
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " <> {0}", " <> '{0}'")
+                            ls_Add += " <> '{0}'"
                         Case ">"
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " > {0}", " > '{0}'")
+                            ls_Add += " > '{0}'"
                         Case ">="
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " >= {0}", " >= '{0}'")
+                            ls_Add += " >= '{0}'"
                         Case "<"
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " < {0}", " < '{0}'")
+                            ls_Add += " < '{0}'"
                         Case "<="
-                            ls_Add += IIf(IsNumeric(R.Cells(3).Value), " <= {0}", " <= '{0}'")
+                            ls_Add += " <= '{0}'"
                         Case "IS NULL"
                             ls_Add += " IS NULL "
                         Case "IS NOT NULL"

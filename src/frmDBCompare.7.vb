@@ -49,10 +49,9 @@ Partial Public Class frmDbCompare
                 ' ",A," is left.
                 ls_Temp = Replace(ls_Temp, "," & lo_Row("name") & ",", ",")
             End If
-            ' Drops the leading comma. It is rebuilt on every pass, so it reflects ls_Temp after
-            ' the last second-database row.
-            ls_db1 = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
         Next
+        ' Drops the leading comma, also when the second database has no triggers.
+        ls_db1 = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
 
         txtSameTrigger.Text = Replace(ls_1Trigger, ",", vbCrLf) & vbCrLf & "数量:" & li_same & "个"
         ' Shared names were counted in both totals. In the A,B,C / B,C,D example, 3 - 2 = 1
@@ -60,9 +59,12 @@ Partial Public Class frmDbCompare
         txtdb1Trigger.Text = Replace(ls_db1, ",", vbCrLf) & vbCrLf & "数量:" & (li_db1 - li_same) & "个"
         txtdb2Trigger.Text = Replace(ls_SameTrigger, ",", vbCrLf) & vbCrLf & "数量:" & (li_db2 - li_same) & "个"
 
-        ' With no shared triggers, the mismatch box keeps its previous text and the end message is
-        ' not written.
-        If ls_1Trigger = "" Then Exit Sub
+        ' With no shared triggers, the mismatch box is emptied and the method ends here.
+        If ls_1Trigger = "" Then
+            txtNotSameTrigger.Text = ""
+            txtHelp.Text &= "触发器比较结束" & vbCrLf
+            Exit Sub
+        End If
         ' Removes the trailing comma so Split does not return an empty last element. The empty
         ' check below still skips any empty entries.
         ls_1Trigger = Strings.Left(ls_1Trigger, Len(ls_1Trigger) - 1)
@@ -150,14 +152,17 @@ Partial Public Class frmDbCompare
         RecordLog(TypeName(Me) & ":cmdRefreshView_Click", "Click")
 
         Dim ls_ConnectionString As String = GetConnectionString(txtSrv, txtUser, txtPwd, cboDb)
+        Dim oSql As Art.Base.Database.TSqlHandle = Nothing
         Try
-            Dim oSql As Art.Base.Database.TSqlHandle = New Art.Base.Database.TSqlHandle(ls_ConnectionString)
+            oSql = New Art.Base.Database.TSqlHandle(ls_ConnectionString)
             RefreshView(oSql)
             MsgBox("刷新完毕", MsgBoxStyle.Information, "信息提示")
-            oSql.ClearUp()
-            oSql = Nothing
         Catch ex As Exception
             MsgBox("刷新失败:" & ex.ToString, MsgBoxStyle.Information, "信息提示")
+        Finally
+            ' The connection is released also when the refresh fails.
+            If oSql IsNot Nothing Then oSql.ClearUp()
+            oSql = Nothing
         End Try
     End Sub
 
@@ -190,14 +195,17 @@ Partial Public Class frmDbCompare
         RecordLog(TypeName(Me) & ":cmdRefreshView2_Click", "Click")
 
         Dim ls_ConnectionString As String = GetConnectionString(txtSrv2, txtUser2, txtPwd2, cboDb2)
+        Dim oSql As Art.Base.Database.TSqlHandle = Nothing
         Try
-            Dim oSql As Art.Base.Database.TSqlHandle = New Art.Base.Database.TSqlHandle(ls_ConnectionString)
+            oSql = New Art.Base.Database.TSqlHandle(ls_ConnectionString)
             RefreshView(oSql)
             MsgBox("刷新完毕", MsgBoxStyle.Information, "信息提示")
-            oSql.ClearUp()
-            oSql = Nothing
         Catch ex As Exception
             MsgBox("刷新失败:" & ex.ToString, MsgBoxStyle.Information, "信息提示")
+        Finally
+            ' The connection is released also when the refresh fails.
+            If oSql IsNot Nothing Then oSql.ClearUp()
+            oSql = Nothing
         End Try
     End Sub
 
@@ -247,7 +255,8 @@ Partial Public Class frmDbCompare
             Try
                 ' Single quotes are doubled so names that contain them stay inside the string
                 ' literal.
-                ls_SqlText = String.Format("EXEC SP_REFRESHVIEW '{0}'", Replace(rs("name").ToString(), "'", "''"))
+                ' SP_REFRESHSQLMODULE refreshes views and stored procedures alike.
+                ls_SqlText = String.Format("EXEC SP_REFRESHSQLMODULE '{0}'", Replace(rs("name").ToString(), "'", "''"))
                 If ao_SqlHandle.UpdateSql(ls_SqlText) = False Then
                     MsgBox(String.Format("[{0}].{1} 刷新失败!", ao_SqlHandle.Database, rs("name")), MsgBoxStyle.Information, "信息提示")
                 End If

@@ -20,6 +20,7 @@ Partial Public Class frmDbCompare
                 mo_SqlHandle1 = Nothing
                 mo_SqlHandle2.ClearUp()
                 mo_SqlHandle2 = Nothing
+                mb_Connected = False
             End If
 
             ms_ConnectionString1 = modGlobal.GetConnectionString(Me.txtSrv, Me.txtUser, Me.txtPwd, Me.cboDb)
@@ -101,8 +102,9 @@ Partial Public Class frmDbCompare
             oNode.SetAttribute("Server2", Me.txtSrv2.Text)
             oNode.SetAttribute("User1", Me.txtUser.Text)
             oNode.SetAttribute("User2", Me.txtUser2.Text)
-            oNode.SetAttribute("Passwd1", Me.txtPwd.Text)
-            oNode.SetAttribute("Passwd2", Me.txtPwd2.Text)
+            ' Passwords are kept encrypted for the current user, never as plain text.
+            oNode.SetAttribute("Passwd1", ProtectPassword(Me.txtPwd.Text))
+            oNode.SetAttribute("Passwd2", ProtectPassword(Me.txtPwd2.Text))
             oNode.SetAttribute("Database1", Me.cboDb.Text)
             oNode.SetAttribute("Database2", Me.cboDb2.Text)
 
@@ -153,8 +155,8 @@ Partial Public Class frmDbCompare
                 Me.txtSrv2.Text = oNode.GetAttribute("Server2")
                 Me.txtUser.Text = oNode.GetAttribute("User1")
                 Me.txtUser2.Text = oNode.GetAttribute("User2")
-                Me.txtPwd.Text = oNode.GetAttribute("Passwd1")
-                Me.txtPwd2.Text = oNode.GetAttribute("Passwd2")
+                Me.txtPwd.Text = UnprotectPassword(oNode.GetAttribute("Passwd1"))
+                Me.txtPwd2.Text = UnprotectPassword(oNode.GetAttribute("Passwd2"))
                 Me.cboDb.Text = oNode.GetAttribute("Database1")
                 Me.cboDb2.Text = oNode.GetAttribute("Database2")
                 ' Only four checkboxes are saved. chkFunc and chkTiger are not restored.
@@ -239,9 +241,11 @@ Partial Public Class frmDbCompare
         Me.txtdb1Table.Text = Replace(ls3, ",", vbCrLf) & vbCrLf & "All [" & il1 - il3 & "]tables "
         Me.txtdb2Table.Text = Replace(ls4, " ", vbCrLf) & vbCrLf & "All [" & il2 - il3 & "]tables "
 
-        ' With no shared tables, the column comparison is skipped and the differing-tables box
-        ' keeps its old text.
+        ' With no shared tables, the column comparison is skipped and the differing-tables box is
+        ' emptied.
         If ls2 = "" Then
+            Me.txtNotSameTable.Text = ""
+            Me.txtHelp.Text += "[完成主题为表的比较]"
             Exit Sub
         End If
         ls2 = Microsoft.VisualBasic.Left(ls2, Len(ls2) - 1)
@@ -251,10 +255,12 @@ Partial Public Class frmDbCompare
         il2 = 0
         For il1 = LBound(ls1) To UBound(ls1)
             If ls1(il1) <> "" Then
-                ls4 = "SELECT * FROM " & ls1(il1) & " is"
+                ' The table's columns with their lengths, as CompareTwoTable reads them.
+                ls4 = "SELECT c.name AS Name, c.length AS Length FROM syscolumns c INNER JOIN sysobjects o ON c.id = o.id " & _
+                      "WHERE o.xtype = 'U' AND o.name = @p0"
 
-                lo_Table1 = Me.mo_SqlHandle1.GetDataTableBySql(ls4)
-                lo_Table2 = Me.mo_SqlHandle2.GetDataTableBySql(ls4)
+                lo_Table1 = Me.mo_SqlHandle1.GetDataTableBySql(ls4, ls1(il1))
+                lo_Table2 = Me.mo_SqlHandle2.GetDataTableBySql(ls4, ls1(il1))
                 If CompareTwoTable(lo_Table1, lo_Table2) = False Then
                     ls5 = ls5 & ls1(il1) & "::Db1--"
                     ' These fields are set by CompareTwoTable as a side effect, so they must be
@@ -302,5 +308,15 @@ Partial Public Class frmDbCompare
         ' Tables count as matching when both leftover lists are equal, and that includes both
         ' being empty.
         Return Me.ms_FieldOneNames = ms_FieldTwoNames
+    End Function
+
+    Private Shared Function ProtectPassword(ByVal as_Password As String) As String
+        Return Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(as_Password), _
+            Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    Private Shared Function UnprotectPassword(ByVal as_Saved As String) As String
+        Return System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(as_Saved), _
+            Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
     End Function
 End Class

@@ -45,11 +45,9 @@ Partial Public Class frmDbCompare
                 ' ls_SameTree is the set of names found only in the first database.
                 ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
-
-            ' This is recomputed after every row of the second database, so the value from the
-            ' last row is the one shown.
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
+        ' Drops the leading line break, also when the second database has no views.
+        ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
 
         ' Names are joined with "|" and followed by the total on a second line.
         txtSameView.Text = Replace(ls_Same, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_SameCount, String) + " )个"
@@ -60,13 +58,15 @@ Partial Public Class frmDbCompare
 
         txtdb2View.Text = Replace(ls_db2, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_Count2 - li_SameCount, String) + " )个"
 
-        ' With no shared names, the method returns here. The text boxes for differing objects are
-        ' left unchanged and the end line is not logged.
+        ' With no shared names, the box for differing objects is emptied and the method ends here.
         If ls_Same = "" Then
+            txtNotSameView.Text = ""
+            txtHelp.Text += "[View] 结束" + vbCrLf
             Exit Sub
         End If
 
-        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 1)
+        ' Drops the last line break, both of its characters.
+        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 2)
 
         Dim lts_Same() As String
         lts_Same = Split(ls_Same, vbCrLf)
@@ -93,9 +93,8 @@ Partial Public Class frmDbCompare
                 ls_db1Sql = mo_SqlHandle1.GetCreateViewSql(lts_Same(li_Count1))
                 ls_db2Sql = mo_SqlHandle2.GetCreateViewSql(lts_Same(li_Count1))
 
-                ' A view is reported only when both its column layout and its definition text
-                ' differ. A difference in just one of them is not listed.
-                If CompareTwoTable(lo_db1Table, lo_db2Table) = False And ls_db1Sql <> ls_db2Sql Then
+                ' A view is reported when its column layout or its definition text differs.
+                If CompareTwoTable(lo_db1Table, lo_db2Table) = False Or ls_db1Sql <> ls_db2Sql Then
 
 
                     ls_db1 = ls_db1 + lts_Same(li_Count1) + " 相同但不一致  "
@@ -162,8 +161,8 @@ Partial Public Class frmDbCompare
 
                 ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
+        ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
 
         txtSameProc.Text = Replace(ls_Same, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_SameCount, String) + " )个"
 
@@ -172,10 +171,12 @@ Partial Public Class frmDbCompare
         txtdb2Proc.Text = Replace(ls_db2, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_Count2 - li_SameCount, String) + " )个"
 
         If ls_Same = "" Then
+            txtNotSameProc.Text = ""
+            txtHelp.Text += "[Proc] 结束" + vbCrLf
             Exit Sub
         End If
 
-        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 1)
+        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 2)
 
         Dim lts_Same() As String
         lts_Same = Split(ls_Same, vbCrLf)
@@ -241,8 +242,8 @@ Partial Public Class frmDbCompare
 
                 ls_SameTree = Replace(ls_SameTree, vbCrLf & lo_Row("name") & vbCrLf, vbCrLf)
             End If
-            ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
         Next
+        ls_db1 = Strings.Right(ls_SameTree, Len(ls_SameTree) - 2)
 
         txtSameFunc.Text = Replace(ls_Same, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_SameCount, String) + " )个"
 
@@ -251,10 +252,12 @@ Partial Public Class frmDbCompare
         txtdb2Func.Text = Replace(ls_db2, vbCrLf, "|") + vbCrLf + "总共( " + CType(li_Count2 - li_SameCount, String) + " )个"
 
         If ls_Same = "" Then
+            txtNotSameFunc.Text = ""
+            txtHelp.Text += "[Func] 结束" + vbCrLf
             Exit Sub
         End If
 
-        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 1)
+        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 2)
 
         Dim lts_Same() As String
         lts_Same = Split(ls_Same, vbCrLf)

@@ -31,7 +31,7 @@ Public Class frmDocument
         Dim lo_XmlDocument As XmlDocument
         Dim ls_Xml As String
 
-        ' Any failure leaves mo_Xml Nothing and the list empty.
+        ' Any failure leaves mo_Xml Nothing and the list empty, and is shown to the user.
         Try
 
             ls_Xml = DbTool.TelnetLog.GetDocumentXml()
@@ -43,8 +43,11 @@ Public Class frmDocument
             ' Assigned only after a full parse, so the timer never sees a partial document.
             mo_Xml = lo_XmlDocument
 
+        Catch ex As Exception When TypeOf ex.GetBaseException() Is ThreadAbortException
+            ' A thread aborted as the program ends shows nothing.
         Catch ex As Exception
-
+            RecordError(ex)
+            If Not Me.IsDisposed Then Me.BeginInvoke(New MethodInvoker(Sub() RaiseError(ex)))
         End Try
 
 
@@ -54,6 +57,7 @@ Public Class frmDocument
 
         Dim lo_Form As New frmFileDownload(as_File, as_Name)
         lo_Form.ShowDialog()
+        lo_Form.Dispose()
         lo_Form = Nothing
 
     End Sub

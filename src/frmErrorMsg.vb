@@ -22,6 +22,7 @@ Friend Class frmErrorMsg
 	End Sub
 	
 	Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
+		Dim intHandle As Short = 0
 		Try
             With Me.cdgFileSave
                 .Title = "Save Error Information"
@@ -34,13 +35,15 @@ Friend Class frmErrorMsg
                     ' leave the old file's tail behind.
                     Kill(.FileName)
                 End If
-                Dim intHandle As Short
                 intHandle = FreeFile()
                 FileOpen(intHandle, .FileName, OpenMode.Binary)
                 FilePut(intHandle, Me.txtDetail.Text)
                 FileClose(intHandle)
             End With
 		Catch ex As Exception
+			' A file left open by a failed write is closed, and the user learns the details weren't saved.
+			If intHandle <> 0 Then FileClose(intHandle)
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation, "WARNING")
 		End Try
 	End Sub
 	

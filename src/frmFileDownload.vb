@@ -51,49 +51,62 @@ Public Class frmFileDownload
 
     Private Sub DownloadFile()
         Dim lo_Client As New WebClient
-        lo_Client.DownloadData(Me.ms_Url)
-        Dim li_RemainingBytes As Integer
-        Dim li_TotalBytes As Integer
-        Dim li_ByteBuffer As Integer
-        Dim lo_NewFileStream As FileStream
-        Dim lo_ReadStream As StreamReader
-        Dim byteBuffer() As Byte
-        Dim lo_Stream As Stream = lo_Client.OpenRead(Me.ms_Url)
-        lo_ReadStream = New StreamReader(lo_Stream)
-        li_TotalBytes = Me.ProgressBar1.Maximum
-        ' ReDim gives Maximum + 1 bytes, e.g. 1001 for 1000; the loop ends only when Read returns
-        ' 0.
-        ReDim byteBuffer(li_TotalBytes)
-        li_RemainingBytes = byteBuffer.Length
-        li_ByteBuffer = 0
-        Dim li_ActualData As Integer
-        While li_TotalBytes > 0
-            li_ActualData = lo_Stream.Read(byteBuffer, li_ByteBuffer, li_RemainingBytes)
-            If li_ActualData = 0 Then
-                Exit While
-            Else
-                li_ByteBuffer += li_ActualData
-                li_RemainingBytes -= li_ActualData
-                Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value += li_ActualData))
-            End If
-        End While
-        Me.Invoke(New MethodInvoker(AddressOf SetSaveFile))
-        lo_NewFileStream = New FileStream(Me.ms_File, FileMode.OpenOrCreate, FileAccess.Write)
-        lo_NewFileStream.Write(byteBuffer, 0, li_ByteBuffer)
-        lo_NewFileStream.Close()
-        lo_ReadStream.Close()
-        Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value = Me.ProgressBar1.Maximum))
+        Dim lo_Stream As Stream = Nothing
+        Try
+            lo_Client.DownloadData(Me.ms_Url)
+            Dim li_RemainingBytes As Integer
+            Dim li_TotalBytes As Integer
+            Dim li_ByteBuffer As Integer
+            Dim lo_NewFileStream As FileStream
+            Dim lo_ReadStream As StreamReader
+            Dim byteBuffer() As Byte
+            lo_Stream = lo_Client.OpenRead(Me.ms_Url)
+            lo_ReadStream = New StreamReader(lo_Stream)
+            li_TotalBytes = Me.ProgressBar1.Maximum
+            ' ReDim gives Maximum + 1 bytes, e.g. 1001 for 1000; the loop ends only when Read returns
+            ' 0.
+            ReDim byteBuffer(li_TotalBytes)
+            li_RemainingBytes = byteBuffer.Length
+            li_ByteBuffer = 0
+            Dim li_ActualData As Integer
+            While li_TotalBytes > 0
+                li_ActualData = lo_Stream.Read(byteBuffer, li_ByteBuffer, li_RemainingBytes)
+                If li_ActualData = 0 Then
+                    Exit While
+                Else
+                    li_ByteBuffer += li_ActualData
+                    li_RemainingBytes -= li_ActualData
+                    Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value += li_ActualData))
+                End If
+            End While
+            Me.Invoke(New MethodInvoker(AddressOf SetSaveFile))
+            ' Create empties a file that is already there, so none of its old bytes stay behind.
+            lo_NewFileStream = New FileStream(Me.ms_File, FileMode.Create, FileAccess.Write)
+            lo_NewFileStream.Write(byteBuffer, 0, li_ByteBuffer)
+            lo_NewFileStream.Close()
+            lo_ReadStream.Close()
+            Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value = Me.ProgressBar1.Maximum))
 
-        Me.Invoke(New MethodInvoker(Sub() MsgBox("文件下载成功啦...", MsgBoxStyle.Information, "文件下载---")))
-        gs_Para = Me.ms_File
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("文件下载成功啦...", MsgBoxStyle.Information, "文件下载---")))
+            gs_Para = Me.ms_File
 
-        Me.Invoke(New MethodInvoker(AddressOf Me.Close))
+            Me.Invoke(New MethodInvoker(AddressOf Me.Close))
+        Catch ex As Exception When TypeOf ex.GetBaseException() Is ThreadAbortException
+            ' Stop ends the download, also while WebClient reads it.
+        Catch ex As Exception
+            ' A network error ends the download too; the open form shows it.
+            Call modGlobal.RecordError(ex)
+            If Not Me.IsDisposed Then Me.BeginInvoke(New MethodInvoker(Sub() modErrorHandling.RaiseError(ex)))
+        Finally
+            If lo_Stream IsNot Nothing Then lo_Stream.Close()
+        End Try
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
 
         Try
-            Me.mo_Thread.Suspend()
+            ' Aborting ends the worker, which closes its stream and connection.
+            Me.mo_Thread.Abort()
         Catch ex As Exception
 
         End Try

@@ -11,10 +11,11 @@ Public Class frmStat
         Call TDataGridView.AddDgvTextColumn(dgvData, C_cInd_Name, C_cInd_Name, 80)
         mo_SqlHandle = go_Object
         Dim ls_Sql As String
-        ' Keeps only statistics named like _WA_Sys% with IndId above zero, then applies stats_date
-        ' per table and statistic; indid 1 is labelled clustered, any other value nonclustered.
+        ' Keeps only statistics named like _WA_Sys% with IndId above zero, then reads stats_date
+        ' per table and statistic and the columns whose names the statistic's name holds; indid 1
+        ' is labelled clustered, any other value nonclustered.
         ls_Sql = "Select 上次分析统计日期, 索引名,索引列,索引ID From (" & vbCrLf & _
-        "SELECT TableViewName = CONVERT(NVARCHAR(261), CASE WHEN o.Type IN('V', 'U') THEN o.Name ELSE '(invalid)' END), o.Name AS 上次分析统计日期, " & vbCrLf & _
+        "SELECT TableViewName = CONVERT(NVARCHAR(261), CASE WHEN o.Type IN('V', 'U') THEN o.Name ELSE '(invalid)' END), " & vbCrLf & _
         "        StatisticsName = i.Name, " & vbCrLf & _
         "        Columns = o.Id, " & vbCrLf & _
         "        StatisticsColumns = i.indid " & vbCrLf & _
@@ -24,12 +25,12 @@ Public Class frmStat
         "    AND    i.IndId > 0 " & vbCrLf & _
         "    AND    i.Status & 0xA00000 = 0x800000 " & vbCrLf & _
         "    AND    o.Deltrig = 0 " & vbCrLf & _
-        ") ms cross apply(select ltrim(rtrim(convert(varchar(25),上次分析统计日期,20))) as '上次分析统计日期'  ," & vbCrLf & _
-                    "(SELECT c.Name, CONVERT(NVARCHAR(4000), next TableViewName " & vbCrLf & _
-                        "FROM   syscolumns c WHERE  ms.columns = c.Id AND CHARINDEX(c.Name, ms.Name) > 0 FOR XML PATH('')) + ', ', '') AS '索引名',  " & vbCrLf & _
-                    "CASE WHEN ms.indid = 1 THEN '聚集索引' " & vbCrLf & _
+        ") ms cross apply(select ltrim(rtrim(convert(varchar(25),stats_date(ms.Columns, ms.StatisticsColumns),20))) as '上次分析统计日期'  ," & vbCrLf & _
+                    "ms.StatisticsName AS '索引名', " & vbCrLf & _
+                    "ISNULL((SELECT c.Name + ', ' " & vbCrLf & _
+                        "FROM   syscolumns c WHERE  ms.Columns = c.Id AND CHARINDEX(c.Name, ms.StatisticsName) > 0 FOR XML PATH('')), '') AS '索引列',  " & vbCrLf & _
+                    "CASE WHEN ms.StatisticsColumns = 1 THEN '聚集索引' " & vbCrLf & _
                             "ELSE '非聚集索引' END '索引ID' " & vbCrLf & _
-                            "from dbo.stats_date(TableViewName, StatisticsName   )" & vbCrLf & _
                             ") p"
 
 

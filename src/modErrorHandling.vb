@@ -64,6 +64,7 @@ Module modErrorHandling
             .DetailErrorMessage = ls_Msg
             ' Blocks the caller until the user closes the dialog.
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

@@ -106,7 +106,7 @@ Module modGlobal
         If li_Pos = 0 Then
             RecordLog(as_Position, "", as_Content, gi_Type)
         Else
-            RecordLog(Right(as_Position, Len(as_Position) - li_Pos - 1), Left(as_Position, li_Pos - 1), as_Content, gi_Type)
+            RecordLog(Right(as_Position, Len(as_Position) - li_Pos), Left(as_Position, li_Pos - 1), as_Content, gi_Type)
         End If
     End Sub
     Public Sub RecordLog(ByVal as_Position As String, ByVal as_Method As String, ByVal as_Content As String)
@@ -123,8 +123,12 @@ Module modGlobal
 
         ' Entries are sent to the server only after RecordLogonInfo has set a user id. Before that
         ' they are written only to the local file.
+        ' A server that can't be reached loses the entry; the local file still has it.
         If ml_UserId > 0 Then
-            TelnetLog.RecordLog(ml_UserId, ml_UsingId, ai_Type, as_Method, as_Content, ls_Now)
+            Try
+                TelnetLog.RecordLog(ml_UserId, ml_UsingId, ai_Type, as_Method, as_Content, ls_Now)
+            Catch loex_Err As Exception
+            End Try
         End If
     End Sub
     Public Sub RecordError(ByVal ao_Exception As Exception)
@@ -143,7 +147,10 @@ Module modGlobal
         ls_Content = String.Format(ls_Content, ls_Now, as_Method, ai_Type.ToString, TGlobal.ConvertStringToXML(as_Error))
         WriteToFile(TSafeCert.GetPath & "\dbtool_err" & Const_LogExt, ls_Content)
         '发送到服务器
-        TelnetLog.RecordLog(ml_UserId, ml_UsingId, ai_Type, as_Method, as_Error, ls_Now)
+        Try
+            TelnetLog.RecordLog(ml_UserId, ml_UsingId, ai_Type, as_Method, as_Error, ls_Now)
+        Catch loex_Err As Exception
+        End Try
     End Sub
     Private Sub WriteToFile(ByVal as_File As String, ByVal as_Content As String)
         Dim ls_NewFileName As String, li_FindPos As Integer
@@ -190,13 +197,11 @@ Module modGlobal
             If li_FindPos = -1 Then
                 ls_NewFileName = as_FileName & Now.ToString("yyyyMMddhhmmss")
             Else
-                ' The incoming name already carries yyyyMM, so the rolled-over name ends up with
-                ' the month twice before the extension.
-                ls_NewFileName = Left(as_FileName, li_FindPos) & Now.ToString("yyyyMM") & _
+                ' The incoming name already carries yyyyMM; the time down to the second follows it,
+                ' so a second rollover in the same month gets a name of its own.
+                ls_NewFileName = Left(as_FileName, li_FindPos) & Now.ToString("yyyyMMddHHmmss") & _
                     Right(as_FileName, as_FileName.Length - li_FindPos)
             End If
-            ' Rename throws if the target name already exists, and the Catch in WriteToFile
-            ' discards that exception.
             Rename(as_FileName, ls_NewFileName)
         End If
     End Sub
@@ -290,21 +295,22 @@ Module modGlobal
     Public Function GetDbTreeXml(ByVal ao_SqlHandle As TSqlHandle) As XmlDocument
         Dim lo_DbTreeXml As XmlDocument, lo_DataTable As DataTable, ls_Help As String
         Dim lo_StructureElement As XmlElement, lo_ParentElement As XmlElement
-        ls_Help = My.Resources.DbTreeXml & ao_SqlHandle.Database & "</db></db-tree>"
-        ls_Help = ls_Help & Chr(34) & "Tables" & Chr(34) & " id="""" all=""false"" open=""false"" url="""" target=""""></node>"
-        ls_Help = ls_Help & Chr(34) & "Views" & Chr(34) & "  id="""" all=""false"" open=""false"" url="""" target=""""></node>"
+        ls_Help = My.Resources.DbTreeXml & ao_SqlHandle.Database & "</db>"
+        ls_Help = ls_Help & "<node name=" & Chr(34) & "Tables" & Chr(34) & " id="""" all=""false"" open=""false"" url="""" target=""""></node>"
+        ls_Help = ls_Help & "<node name=" & Chr(34) & "Views" & Chr(34) & "  id="""" all=""false"" open=""false"" url="""" target=""""></node>"
 
         ls_Help = ls_Help & "<node name=" & Chr(34) & "Stored Procedures" & Chr(34) & "  id="""" all=""false"" "
         ls_Help = ls_Help & "open=""false"" url="""" target=""""></node>"
 
         ls_Help = ls_Help & "<node name=" & Chr(34) & "Functions" & Chr(34) & "  id="""" all=""false"" "
         ls_Help = ls_Help & "open=""false"" url="""" target=""""></node>"
+        ls_Help = ls_Help & "</db-tree>"
 
         lo_DbTreeXml = New XmlDocument()
         lo_DbTreeXml.LoadXml(ls_Help)
 
         '添加表
-        ls_Help = "select a.domain_name as parent, b.table_name as code, c.remark as name, '0' as ""all"",""false"" as ""open"", "
+        ls_Help = "select a.domain_name as parent, b.table_name as code, c.remark as name, '0' as ""all"",'false' as ""open"", "
         ls_Help = ls_Help & "c.namespace_name as value, '0' as target, '0' as url from user_domain a inner join user_def_data b "
         ls_Help = ls_Help & "on a.domain_id = b._domain_id inner join user_def c on b._table_id = c._table_id "
         ' Ordering by parent and name makes each group's children appear sorted, because nodes are
@@ -326,7 +332,7 @@ Module modGlobal
 
             lo_ParentElement.SetAttribute("url", String.Format("frmTableView.aspx?TableId={0}&DbItem={1}", _
                    Trim(CStr(lo_DataRow.Item("code"))), Trim(lo_DataRow.Item("all").ToString)))
-            lo_ParentElement.SetAttribute("name", lo_DataRow.Item("value").ToString & "(" & lo_DataRow.Item("name").ToString)
+            lo_ParentElement.SetAttribute("name", lo_DataRow.Item("value").ToString & "(" & lo_DataRow.Item("name").ToString & ")")
         Next
         lo_DataTable.Dispose()
         lo_DataTable = Nothing
@@ -363,6 +369,7 @@ Module modGlobal
             lo_Download = New frmFileDownload(String.Format("DbTool_{0}.xfu", li_SoftVersionId.ToString), _
                                             String.Format("DbTool_Upd_{0}.xfu", My.Application.Info.Version.ToString))
             lo_Download.ShowDialog()
+            lo_Download.Dispose()
             lo_Download = Nothing
         End If
     End Sub

@@ -25,8 +25,9 @@ Namespace Database
             End Get
         End Property
 
-        Public Function GetDataTableBySql(ByVal as_Sql As String) As DataTable
-            Return Query(as_Sql)
+        ''' <summary>Runs a query; the values go in as its parameters @p0, @p1 and so on.</summary>
+        Public Function GetDataTableBySql(ByVal as_Sql As String, ByVal ParamArray ao_Values() As Object) As DataTable
+            Return Query(as_Sql, ao_Values)
         End Function
 
         ''' <summary>True when the statement ran without reporting 0 rows changed.</summary>

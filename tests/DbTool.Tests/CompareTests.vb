@@ -49,6 +49,17 @@ Public Class CompareTests
     End Sub
 
     <Fact>
+    Public Sub ReadAgainAfterAFailedReadConnects()
+        Press(mo_Form.cmdSet)
+        mo_Form.chkTable.Checked = False
+        Press(mo_Form.cmdCompare)
+        mo_Form.txtPwd2.Text = "wrong"
+        Assert.StartsWith("xError Message: ", Press(mo_Form.cmdSet).Single())
+        mo_Form.txtPwd2.Text = Password
+        Assert.EndsWith(": 成功建立连接", Press(mo_Form.cmdSet).Single())
+    End Sub
+
+    <Fact>
     Public Sub CompareListsSharedOnlyInOneAndDifferingObjects()
         mo_Form.chkTable.Checked = False
         mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTiger.Checked = True
@@ -58,6 +69,8 @@ Public Class CompareTests
         Assert.StartsWith("v_both|" & vbCrLf & "总共( 1 )个", mo_Form.txtSameView.Text)
         Assert.StartsWith("v_only1|" & vbCrLf & "总共( 1 )个", mo_Form.txtdb1View.Text)
         Assert.StartsWith("v_only2|" & vbCrLf & "总共( 1 )个", mo_Form.txtdb2View.Text)
+        ' v_both's definition differs; the name is listed without a stray line-break character.
+        Assert.StartsWith("v_both 相同但不一致  ", mo_Form.txtNotSameView.Text)
         Assert.StartsWith("p_both|p_common|" & vbCrLf & "总共( 2 )个", mo_Form.txtSameProc.Text)
         Assert.StartsWith("p_only1|", mo_Form.txtdb1Proc.Text)
         Assert.StartsWith("p_only2|", mo_Form.txtdb2Proc.Text)
@@ -74,14 +87,28 @@ Public Class CompareTests
     End Sub
 
     <Fact>
-    Public Sub TableCompareListsTablesThenEndsInTheErrorDialogOnItsSqlServerSql()
+    Public Sub TableCompareListsTablesAndTheColumnsThatDiffer()
         mo_Form.chkTable.Checked = True : mo_Form.chkView.Checked = False
         Press(mo_Form.cmdSet)
-        Dim lo_Texts As List(Of String) = Press(mo_Form.cmdCompare)
-        Assert.StartsWith("xError Message: ", lo_Texts.Single())
+        Assert.StartsWith("提示: 已完成数据库比较", Press(mo_Form.cmdCompare).Single())
         Assert.StartsWith("t_both" & vbCrLf, mo_Form.txtSameTable.Text)
         Assert.StartsWith("t_only1" & vbCrLf, mo_Form.txtdb1Table.Text)
         Assert.StartsWith("t_only2" & vbCrLf, mo_Form.txtdb2Table.Text)
+        Assert.Equal("t_both::Db1--    name(20); ;    name(40); extra(4); ;" & vbCrLf & " all is 1 different tables", mo_Form.txtNotSameTable.Text)
+    End Sub
+
+    <Fact>
+    Public Sub FirstOnlyListsAreFilledWhenDatabase2HasNoneOfAKind()
+        Databases.Run(2, "DROP VIEW v_both, v_only2; DROP PROCEDURE p_both, p_common, p_only2; DROP FUNCTION f_both, f_only2; " &
+                         "DROP TRIGGER tr_both ON t_both; DROP TRIGGER tr_only2 ON t_only2;")
+        mo_Form.chkTable.Checked = False
+        mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTiger.Checked = True
+        Press(mo_Form.cmdSet)
+        Press(mo_Form.cmdCompare)
+        Assert.Equal("v_both|v_only1|" & vbCrLf & "总共( 2 )个", mo_Form.txtdb1View.Text)
+        Assert.Equal("p_both|p_common|p_only1|" & vbCrLf & "总共( 3 )个", mo_Form.txtdb1Proc.Text)
+        Assert.Equal("f_both|f_only1|" & vbCrLf & "总共( 2 )个", mo_Form.txtdb1Func.Text)
+        Assert.Equal("tr_both" & vbCrLf & "tr_only1" & vbCrLf & vbCrLf & "数量:2个", mo_Form.txtdb1Trigger.Text)
     End Sub
 
     <Fact>
@@ -148,7 +175,12 @@ Public Class CompareTests
                       lo_Form.txtSrv2.Text, lo_Form.txtUser2.Text, lo_Form.txtPwd2.Text, lo_Form.cboDb2.Text})
         Assert.True(lo_Form.chkType.Checked And lo_Form.chkProc.Checked)
         lo_Form.Close()
-        File.Delete(Path.Combine(Art.Base.SafeCert.TSafeCert.GetPath(), "dbCompare.xml"))
+        Dim ls_File As String = Path.Combine(Art.Base.SafeCert.TSafeCert.GetPath(), "dbCompare.xml")
+        Dim ls_Saved As String = File.ReadAllText(ls_File)
+        File.Delete(ls_File)
+        ' The passwords are not in the file as plain text.
+        Assert.DoesNotContain("Passwd1=""" & Password & """", ls_Saved)
+        Assert.DoesNotContain("Passwd2=""" & Password & """", ls_Saved)
     End Sub
 
     <Fact>

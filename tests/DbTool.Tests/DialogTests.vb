@@ -97,13 +97,13 @@ Public Class DialogTests
     End Function
 
     <Fact>
-    Public Sub ConditionQuotesTextNotNumbersAndJoinsRowsByTheirConnector()
-        Dim lo_Form As frmCondition = Condition({"AND", "id", ">=", "12"}, {"AND", "name", "=", "O'Neil"},
+    Public Sub ConditionQuotesValuesAndJoinsRowsByTheirConnector()
+        Dim lo_Form As frmCondition = Condition({"AND", "id", ">=", "12"}, {"AND", "name", "=", "O'Neil"}, {"AND", "name", "<>", "007"},
                                                 {"OR", "name", "LIKE '%...%'", "a%b"}, {"AND", "name", "IS NULL", "-"},
                                                 {"OR", "id", "IS NOT NULL", "-"})
         Ui.Click(lo_Form.cmdQuery)
         Assert.True(DbTool.gb_Para)
-        Assert.Equal(" id >= 12 AND name = 'O''Neil' OR name LIKE '%ab%'  AND name IS NULL  OR id IS NOT NULL ", DbTool.gs_Para)
+        Assert.Equal(" id >= '12' AND name = 'O''Neil' AND name <> '007' OR name LIKE '%ab%'  AND name IS NULL  OR id IS NOT NULL ", DbTool.gs_Para)
     End Sub
 
     <Fact>

@@ -67,7 +67,9 @@ Public Class LogServerTests
         End While
         Assert.Equal({"a.txt", "b.bin"}, lo_Form.ListView1.Items.Cast(Of ListViewItem)().Select(Function(lo_Item) lo_Item.Text))
 
+        ' The user saves over a larger file: none of its bytes stay.
         Dim ls_Saved As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bin")
+        File.WriteAllBytes(ls_Saved, New Byte(200000) {})
         lo_Form.ListView1.FocusedItem = lo_Form.ListView1.Items(1)
         Using lo_Dialogs As New Dialogs("OK", Sub(lo_Dialog) Download(lo_Dialog, ls_Saved))
             GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(
@@ -98,29 +100,36 @@ Public Class LogServerTests
     End Sub
 
     ''' <summary>
-    ''' Stop suspends the download's worker with its answer unread; the server still answers the
-    ''' next call at once.
+    ''' Stop ends the download's worker, which releases its connection; the server answers the next
+    ''' call at once.
     ''' </summary>
     <Fact>
-    Public Sub AStoppedDownloadHoldsUpNoOtherCall()
+    Public Sub AStoppedDownloadEndsAndHoldsUpNoOtherCall()
         Dim ls_Large As String = Path.Combine(ms_Data, "documents", "large.bin")
         Using lo_File As New FileStream(ls_Large, FileMode.Create)
-            lo_File.SetLength(64 * 1024 * 1024)
+            lo_File.SetLength(256 * 1024 * 1024)
         End Using
         Dim lo_Form As New frmFileDownload("large.bin", "large.bin")
         lo_Form.Show()
+        Dim lo_Dialogs As New Dialogs
         Ui.Click(lo_Form.cmdDownload)
         Dim lo_Worker As Threading.Thread = GetType(frmFileDownload).GetField("mo_Thread", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(lo_Form)
-        Dim ld_Until As DateTime = Now.AddSeconds(10)
-        While lo_Form.ProgressBar1.Value = 0 And Now < ld_Until
+        ' Stopped while the document comes in.
+        Dim ld_Until As DateTime = Now.AddMilliseconds(300)
+        While Now < ld_Until
             Application.DoEvents()
         End While
         Ui.Click(lo_Form.cmdCancel)
-        ' The worker stops at its next safe point.
-        While (lo_Worker.ThreadState And Threading.ThreadState.Suspended) = 0 And Now < ld_Until
+        ld_Until = Now.AddSeconds(10)
+        While lo_Worker.IsAlive And Now < ld_Until
             Application.DoEvents()
         End While
+        Application.DoEvents()
+        lo_Dialogs.Dispose()
         Try
+            Assert.False(lo_Worker.IsAlive)
+            ' A stop is no error.
+            Assert.Empty(lo_Dialogs.Texts)
             ' RecordLog on a thread of its own, so a call that hangs fails the test instead of holding it.
             Dim ls_Mark As String = Guid.NewGuid().ToString()
             Dim lo_Call As New Threading.Thread(Sub() DbTool.RecordLog("LogServerTests,AfterStop", ls_Mark)) With {.IsBackground = True}
@@ -128,25 +137,59 @@ Public Class LogServerTests
             Assert.True(lo_Call.Join(5000))
             Assert.Contains(ls_Mark, File.ReadAllText(Path.Combine(ms_Data, "log.txt")))
         Finally
-            ' The suspended worker would keep the test process from ending; it may still reach the
-            ' form on its way out.
-            lo_Worker.Abort()
-            While lo_Worker.IsAlive And Now < ld_Until.AddSeconds(10)
-                Application.DoEvents()
-            End While
+            ' A worker still there would keep the test process from ending.
+            If lo_Worker.IsAlive Then lo_Worker.Abort()
             lo_Form.Close()
             File.Delete(ls_Large)
+        End Try
+    End Sub
+
+    ''' <summary>A download that fails on its way shows the error; the program goes on.</summary>
+    <Fact>
+    Public Sub AFailedDownloadShowsTheError()
+        Dim ls_Gone As String = Path.Combine(ms_Data, "documents", "gone.bin")
+        Using lo_File As New FileStream(ls_Gone, FileMode.Create)
+            lo_File.SetLength(16 * 1024 * 1024)
+        End Using
+        Dim lo_Form As New frmFileDownload("gone.bin", "gone.bin")
+        lo_Form.Show()
+        Using lo_Dialogs As New Dialogs
+            Ui.Click(lo_Form.cmdDownload)
+            ' The worker's requests now find no such document.
+            File.Delete(ls_Gone)
+            Dim ld_Until As DateTime = Now.AddSeconds(20)
+            While lo_Dialogs.Texts.Count = 0 And Now < ld_Until
+                Application.DoEvents()
+            End While
+            Assert.StartsWith("xError Message: System.Net.WebException", lo_Dialogs.Texts.Single())
+        End Using
+        lo_Form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorIsRecordedLocallyWhenTheServerCantBeReached()
+        Dim ls_Url As String = DbTool.TelnetLog.Url
+        DbTool.TelnetLog.Url = "http://localhost:1/TelnetLog.asmx"
+        Try
+            Dim ls_Mark As String = Guid.NewGuid().ToString()
+            DbTool.RecordError("LogServerTests", "Offline", "error " & ls_Mark)
+            Assert.Contains("error " & ls_Mark, File.ReadAllText(LocalLog("dbtool_err")))
+        Finally
+            DbTool.TelnetLog.Url = ls_Url
         End Try
     End Sub
 
     <Fact>
     Public Sub LocalLogRollsOverPastFiveMegabytes()
         Dim ls_Log As String = LocalLog("dbtool_info")
-        Dim ls_Rolled As String = LocalLog("dbtool_info" & Now.ToString("yyyyMM"))
-        File.Delete(ls_Rolled)
+        Dim ls_Pattern As String = "dbtool_info" & Now.ToString("yyyyMM") & Now.ToString("yyyyMM") & "*.log"
+        For Each ls_Old As String In Directory.GetFiles(TSafeCert.GetPath(), ls_Pattern)
+            File.Delete(ls_Old)
+        Next
         File.WriteAllText(ls_Log, New String("x"c, 5242880))
         DbTool.RecordLog("LogServerTests,Roll", "past the size")
         Assert.False(File.Exists(ls_Log))
+        Dim ls_Rolled As String = Directory.GetFiles(TSafeCert.GetPath(), ls_Pattern).Single()
         Assert.EndsWith("past the size</log>""" & vbCrLf, File.ReadAllText(ls_Rolled))
         File.Delete(ls_Rolled)
     End Sub

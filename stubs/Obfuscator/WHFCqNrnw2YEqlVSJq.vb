@@ -1,7 +1,7 @@
-' Stand-in for the obfuscator's string class that frmDbCompare.5.Designer.vb calls for its control
-' names, texts and icon key. The real class hides the program's own strings; this one decodes
-' nothing: it gives the number it is asked for as text, a neutral placeholder, so the form builds
-' and opens.
+' Stand-in for the obfuscator's string class that frmDbCompare.SpareTabsAndForm.Designer.vb calls
+' for its control names, texts and icon key. The real class hides the program's own strings; this
+' one decodes nothing: it gives the number it is asked for as text, a neutral placeholder, so the
+' form builds and opens.
 Namespace IBhWnaI9j6ZhEjKky1
 
     Friend NotInheritable Class WHFCqNrnw2YEqlVSJq

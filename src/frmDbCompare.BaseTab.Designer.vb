@@ -1019,9 +1019,9 @@ Partial Class frmDbCompare
         Me.txtSameView.MaxLength = 0
         Me.txtSameView.Multiline = True
         Me.txtSameView.Name = "txtSameView"
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeResultAndScriptTabs()
+        InitializeSpareTabs()
+        InitializeSpareTabsAndForm()
     End Sub
 
 End Class

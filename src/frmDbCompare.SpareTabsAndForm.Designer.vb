@@ -1,7 +1,7 @@
 Partial Class frmDbCompare
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
-	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeSpareTabsAndForm()
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDbCompare))
 		Me.TextBox38.Name = IBhWnaI9j6ZhEjKky1.WHFCqNrnw2YEqlVSJq.q(9980)
 		Me.TextBox38.RightToLeft = System.Windows.Forms.RightToLeft.No

@@ -5,7 +5,7 @@ Partial Class frmDbCompare
 	'It can be modified using the Windows Form Designer.
 	'Do not modify it using the code editor.
 	<System.Diagnostics.DebuggerStepThrough()> _
-	Private Sub InitializeComponentPart2()
+	Private Sub InitializeResultAndScriptTabs()
 		Me.txtSameView.RightToLeft = System.Windows.Forms.RightToLeft.[No]
 		Me.txtSameView.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
 		Me.txtSameView.Size = New System.Drawing.Size(162, 379)

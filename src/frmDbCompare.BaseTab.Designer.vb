@@ -10,7 +10,7 @@ Partial Class frmDbCompare
         Me.Base = New System.Windows.Forms.TabPage()
         Me.fraCompare = New System.Windows.Forms.GroupBox()
         Me.chkFunc = New System.Windows.Forms.CheckBox()
-        Me.chkTiger = New System.Windows.Forms.CheckBox()
+        Me.chkTrigger = New System.Windows.Forms.CheckBox()
         Me.chkProc = New System.Windows.Forms.CheckBox()
         Me.chkView = New System.Windows.Forms.CheckBox()
         Me.chkTable = New System.Windows.Forms.CheckBox()
@@ -329,7 +329,7 @@ Partial Class frmDbCompare
         'fraCompare
         '
         Me.fraCompare.Controls.Add(Me.chkFunc)
-        Me.fraCompare.Controls.Add(Me.chkTiger)
+        Me.fraCompare.Controls.Add(Me.chkTrigger)
         Me.fraCompare.Controls.Add(Me.chkProc)
         Me.fraCompare.Controls.Add(Me.chkView)
         Me.fraCompare.Controls.Add(Me.chkTable)
@@ -354,19 +354,19 @@ Partial Class frmDbCompare
         Me.chkFunc.Text = "函數"
         Me.chkFunc.UseVisualStyleBackColor = False
         '
-        'chkTiger
+        'chkTrigger
         '
-        Me.chkTiger.AutoSize = True
-        Me.chkTiger.BackColor = System.Drawing.SystemColors.Control
-        Me.chkTiger.Cursor = System.Windows.Forms.Cursors.Default
-        Me.chkTiger.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.chkTiger.Location = New System.Drawing.Point(11, 106)
-        Me.chkTiger.Name = "chkTiger"
-        Me.chkTiger.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.chkTiger.Size = New System.Drawing.Size(60, 16)
-        Me.chkTiger.TabIndex = 67
-        Me.chkTiger.Text = "觸發器"
-        Me.chkTiger.UseVisualStyleBackColor = False
+        Me.chkTrigger.AutoSize = True
+        Me.chkTrigger.BackColor = System.Drawing.SystemColors.Control
+        Me.chkTrigger.Cursor = System.Windows.Forms.Cursors.Default
+        Me.chkTrigger.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chkTrigger.Location = New System.Drawing.Point(11, 106)
+        Me.chkTrigger.Name = "chkTrigger"
+        Me.chkTrigger.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.chkTrigger.Size = New System.Drawing.Size(60, 16)
+        Me.chkTrigger.TabIndex = 67
+        Me.chkTrigger.Text = "觸發器"
+        Me.chkTrigger.UseVisualStyleBackColor = False
         '
         'chkProc
         '

@@ -75,8 +75,8 @@ Partial Public Class frmDbCompare
                 Call FuncCompare()
             End If
 
-            If Me.chkTiger.Checked = True Then
-                Call TigerCompare()
+            If Me.chkTrigger.Checked = True Then
+                Call TriggerCompare()
             End If
 
             ' After a comparison, Compare stays disabled until Set connects again.
@@ -159,7 +159,7 @@ Partial Public Class frmDbCompare
                 Me.txtPwd2.Text = UnprotectPassword(oNode.GetAttribute("Passwd2"))
                 Me.cboDb.Text = oNode.GetAttribute("Database1")
                 Me.cboDb2.Text = oNode.GetAttribute("Database2")
-                ' Only four checkboxes are saved. chkFunc and chkTiger are not restored.
+                ' Only four checkboxes are saved. chkFunc and chkTrigger are not restored.
                 Me.chkType.Checked = oNode.GetAttribute("IncludeType")
                 Me.chkTable.Checked = oNode.GetAttribute("IncludeTable")
                 Me.chkView.Checked = oNode.GetAttribute("IncludeView")
@@ -182,7 +182,7 @@ Partial Public Class frmDbCompare
             Call ViewUpdateSql()
             Call ProcUpdateSql()
             Call FuncUpdateSql()
-            Call TigerUpdateSql()
+            Call TriggerUpdateSql()
             ' Building again requires a new connection through Set.
             Me.cmdBuildSql.Enabled = False
             Me.cmdSet.Enabled = True

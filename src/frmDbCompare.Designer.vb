@@ -19,7 +19,7 @@ Partial Class frmDbCompare
     Public WithEvents Label71 As Windows.Forms.Label
     Friend WithEvents fraCompare As Windows.Forms.GroupBox
     Public WithEvents chkFunc As Windows.Forms.CheckBox
-    Public WithEvents chkTiger As Windows.Forms.CheckBox
+    Public WithEvents chkTrigger As Windows.Forms.CheckBox
     Public WithEvents chkProc As Windows.Forms.CheckBox
     Public WithEvents chkView As Windows.Forms.CheckBox
     Friend WithEvents GroupBox1 As Windows.Forms.GroupBox

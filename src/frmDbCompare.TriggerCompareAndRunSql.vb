@@ -10,7 +10,7 @@ Partial Public Class frmDbCompare
     ''' Splits trigger names into first-only, second-only and shared, then lists the shared ones
     ''' whose create scripts differ.
     ''' </summary>
-    Private Sub TigerCompare()
+    Private Sub TriggerCompare()
         ' mo_Table1, mo_Table2 and both handles are used without null checks, so this flag may
         ' only be true once all four are set.
         If mb_Connected = False Then Exit Sub

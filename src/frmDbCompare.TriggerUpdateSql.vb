@@ -10,7 +10,7 @@ Partial Public Class frmDbCompare
     ''' Fills txtTriggerSql with the trigger script. When not connected it returns early and the
     ''' script stays empty.
     ''' </summary>
-    Private Sub TigerUpdateSql()
+    Private Sub TriggerUpdateSql()
 
         txtTriggerSql.Text = ""
         If Not mb_Connected Then

@@ -62,7 +62,7 @@ Public Class CompareTests
     <Fact>
     Public Sub CompareListsSharedOnlyInOneAndDifferingObjects()
         mo_Form.chkTable.Checked = False
-        mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTiger.Checked = True
+        mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTrigger.Checked = True
         Press(mo_Form.cmdSet)
         Assert.StartsWith("提示: 已完成数据库比较", Press(mo_Form.cmdCompare).Single())
 
@@ -102,7 +102,7 @@ Public Class CompareTests
         Databases.Run(2, "DROP VIEW v_both, v_only2; DROP PROCEDURE p_both, p_common, p_only2; DROP FUNCTION f_both, f_only2; " &
                          "DROP TRIGGER tr_both ON t_both; DROP TRIGGER tr_only2 ON t_only2;")
         mo_Form.chkTable.Checked = False
-        mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTiger.Checked = True
+        mo_Form.chkView.Checked = True : mo_Form.chkProc.Checked = True : mo_Form.chkFunc.Checked = True : mo_Form.chkTrigger.Checked = True
         Press(mo_Form.cmdSet)
         Press(mo_Form.cmdCompare)
         Assert.Equal("v_both|v_only1|" & vbCrLf & "总共( 2 )个", mo_Form.txtdb1View.Text)

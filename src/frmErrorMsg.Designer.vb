@@ -18,7 +18,7 @@
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
 	Public cdgFileSave As System.Windows.Forms.SaveFileDialog
-	Public WithEvents cmdPlast As System.Windows.Forms.Button
+	Public WithEvents cmdCopy As System.Windows.Forms.Button
 	Public WithEvents cmdSave As System.Windows.Forms.Button
 	Public WithEvents txtDetail As System.Windows.Forms.TextBox
 	Public WithEvents fraDetail As System.Windows.Forms.GroupBox
@@ -33,7 +33,7 @@
 		Me.components = New System.ComponentModel.Container
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmErrorMsg))
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
-		Me.cmdPlast = New System.Windows.Forms.Button
+		Me.cmdCopy = New System.Windows.Forms.Button
 		Me.cmdSave = New System.Windows.Forms.Button
 		Me.cdgFileSave = New System.Windows.Forms.SaveFileDialog
 		Me.fraDetail = New System.Windows.Forms.GroupBox
@@ -45,18 +45,18 @@
 		Me.fraDetail.SuspendLayout()
 		CType(Me.Image1, System.ComponentModel.ISupportInitialize).BeginInit()
 		Me.SuspendLayout()
-		Me.cmdPlast.BackColor = System.Drawing.SystemColors.Control
-		Me.cmdPlast.Cursor = System.Windows.Forms.Cursors.Default
-		Me.cmdPlast.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.cmdPlast.Image = CType(resources.GetObject("cmdPlast.Image"), System.Drawing.Image)
-		Me.cmdPlast.Location = New System.Drawing.Point(372, 45)
-		Me.cmdPlast.Name = "cmdPlast"
-		Me.cmdPlast.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.cmdPlast.Size = New System.Drawing.Size(30, 29)
-		Me.cmdPlast.TabIndex = 5
-		Me.cmdPlast.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-		Me.ToolTip1.SetToolTip(Me.cmdPlast, "Copy text to clipboard")
-		Me.cmdPlast.UseVisualStyleBackColor = False
+		Me.cmdCopy.BackColor = System.Drawing.SystemColors.Control
+		Me.cmdCopy.Cursor = System.Windows.Forms.Cursors.Default
+		Me.cmdCopy.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.cmdCopy.Image = CType(resources.GetObject("cmdCopy.Image"), System.Drawing.Image)
+		Me.cmdCopy.Location = New System.Drawing.Point(372, 45)
+		Me.cmdCopy.Name = "cmdCopy"
+		Me.cmdCopy.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.cmdCopy.Size = New System.Drawing.Size(30, 29)
+		Me.cmdCopy.TabIndex = 5
+		Me.cmdCopy.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+		Me.ToolTip1.SetToolTip(Me.cmdCopy, "Copy text to clipboard")
+		Me.cmdCopy.UseVisualStyleBackColor = False
 		Me.cmdSave.BackColor = System.Drawing.SystemColors.Control
 		Me.cmdSave.Cursor = System.Windows.Forms.Cursors.Default
 		Me.cmdSave.ForeColor = System.Drawing.SystemColors.ControlText
@@ -70,7 +70,7 @@
 		Me.ToolTip1.SetToolTip(Me.cmdSave, "Save Error Information")
 		Me.cmdSave.UseVisualStyleBackColor = False
 		Me.fraDetail.BackColor = System.Drawing.SystemColors.Control
-		Me.fraDetail.Controls.Add(Me.cmdPlast)
+		Me.fraDetail.Controls.Add(Me.cmdCopy)
 		Me.fraDetail.Controls.Add(Me.cmdSave)
 		Me.fraDetail.Controls.Add(Me.txtDetail)
 		Me.fraDetail.ForeColor = System.Drawing.SystemColors.ControlText

@@ -16,7 +16,7 @@ Friend Class frmErrorMsg
 		Me.cmdDetail.Enabled = False
 	End Sub
 	
-	Private Sub cmdPlast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPlast.Click
+	Private Sub cmdCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCopy.Click
 		My.Computer.Clipboard.Clear()
 		My.Computer.Clipboard.SetText(Me.txtDetail.Text)
 	End Sub

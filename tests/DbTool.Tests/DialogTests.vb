@@ -164,7 +164,7 @@ Public Class DialogTests
                 Ui.Click(lo_Error.cmdDetail)
                 li_Height = lo_Error.Height
                 ls_Detail = lo_Error.txtDetail.Text
-                Ui.Click(lo_Error.cmdPlast)
+                Ui.Click(lo_Error.cmdCopy)
                 Ui.Click(lo_Error.cmdSave)
                 lo_Error.Close()
             End Sub)

@@ -29,8 +29,7 @@ Friend Class frmErrorMsg
                 .Filter = "Text File(*.txt)|*.txt"
                 If .ShowDialog() <> DialogResult.OK Then Exit Sub
                 If Dir(.FileName) <> "" Then
-                    ' 36 is Yes/No buttons (4) plus the question icon (32).
-                    If MsgBox("Cover this file?", 36, "WARNING") = MsgBoxResult.No Then Exit Sub
+                    If MsgBox("Cover this file?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "WARNING") = MsgBoxResult.No Then Exit Sub
                     ' Binary mode does not truncate an existing file, so a shorter text would
                     ' leave the old file's tail behind.
                     Kill(.FileName)

@@ -296,13 +296,13 @@ Module modGlobal
         Dim lo_DbTreeXml As XmlDocument, lo_DataTable As DataTable, ls_Help As String
         Dim lo_StructureElement As XmlElement, lo_ParentElement As XmlElement
         ls_Help = My.Resources.DbTreeXml & ao_SqlHandle.Database & "</db>"
-        ls_Help = ls_Help & "<node name=" & Chr(34) & "Tables" & Chr(34) & " id="""" all=""false"" open=""false"" url="""" target=""""></node>"
-        ls_Help = ls_Help & "<node name=" & Chr(34) & "Views" & Chr(34) & "  id="""" all=""false"" open=""false"" url="""" target=""""></node>"
+        ls_Help = ls_Help & "<node name=" & ControlChars.Quote & "Tables" & ControlChars.Quote & " id="""" all=""false"" open=""false"" url="""" target=""""></node>"
+        ls_Help = ls_Help & "<node name=" & ControlChars.Quote & "Views" & ControlChars.Quote & "  id="""" all=""false"" open=""false"" url="""" target=""""></node>"
 
-        ls_Help = ls_Help & "<node name=" & Chr(34) & "Stored Procedures" & Chr(34) & "  id="""" all=""false"" "
+        ls_Help = ls_Help & "<node name=" & ControlChars.Quote & "Stored Procedures" & ControlChars.Quote & "  id="""" all=""false"" "
         ls_Help = ls_Help & "open=""false"" url="""" target=""""></node>"
 
-        ls_Help = ls_Help & "<node name=" & Chr(34) & "Functions" & Chr(34) & "  id="""" all=""false"" "
+        ls_Help = ls_Help & "<node name=" & ControlChars.Quote & "Functions" & ControlChars.Quote & "  id="""" all=""false"" "
         ls_Help = ls_Help & "open=""false"" url="""" target=""""></node>"
         ls_Help = ls_Help & "</db-tree>"
 

@@ -270,11 +270,11 @@ Public Class TDataGridView
             '全选 取消全选
             If ldgv_DataGridView.Columns(e.ColumnIndex).HeaderText = "全选" Then
                 ldgv_DataGridView.Columns(e.ColumnIndex).HeaderText = "取消全选"
-                SelectDgvAllItem(DirectCast(sender, DataGridView), "X_", False)
+                SelectDgvAllItem(ldgv_DataGridView, "X_", False)
 
             Else
                 ldgv_DataGridView.Columns(e.ColumnIndex).HeaderText = "全选"
-                SelectDgvAllItem(DirectCast(sender, DataGridView), "X_", True)
+                SelectDgvAllItem(ldgv_DataGridView, "X_", True)
             End If
         End If
     End Sub

@@ -284,7 +284,7 @@ Partial Public Class frmDbCompare
     End Sub
 
     Private Function CompareTwoTable(ByVal ao_mo_Table1 As DataTable, ByVal ao_mo_Table2 As DataTable) As Boolean
-        Dim li_NotSame As Integer, lo_DataRow As DataRow, ls_str As String
+        Dim lo_DataRow As DataRow, ls_str As String
         ' Reset on every call so names from the previous table are not carried over.
         Me.ms_FieldOneNames = ""
         Me.ms_FieldTwoNames = ""

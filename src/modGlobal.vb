@@ -68,14 +68,12 @@ Module modGlobal
 
     Public Function GetConnectionString(ByVal ao_Server As TextBox, ByVal ao_User As TextBox, _
                                         ByVal ao_Password As TextBox, ByVal ao_Database As ComboBox) As String
-        Dim ls_ConnectionString As String
-        ls_ConnectionString = CONST_CONNECTION_STRING
         ' The four values fill placeholders {0}..{3} in the order server, database, user,
         ' password. An empty database text fills {1} with "".
         If String.IsNullOrEmpty(ao_Database.Text) Then
-            Return String.Format(ls_ConnectionString, ao_Server.Text, "", ao_User.Text, ao_Password.Text)
+            Return String.Format(CONST_CONNECTION_STRING, ao_Server.Text, "", ao_User.Text, ao_Password.Text)
         Else
-            Return String.Format(ls_ConnectionString, ao_Server.Text, ao_Database.Text, ao_User.Text, ao_Password.Text)
+            Return String.Format(CONST_CONNECTION_STRING, ao_Server.Text, ao_Database.Text, ao_User.Text, ao_Password.Text)
         End If
     End Function
     Public Sub SetDatabaseNames(ByVal as_ConnectionString As String, ByVal ao_Database As ComboBox)
@@ -117,8 +115,7 @@ Module modGlobal
    ByVal as_Content As String, ByVal ai_Type As Integer)
         Dim ls_Content As String, ls_Now As String
         ls_Now = Now.ToString
-        ls_Content = LOG_DEFINE
-        ls_Content = String.Format(ls_Content, ls_Now, as_Method, ai_Type.ToString, TGlobal.ConvertStringToXML(as_Content))
+        ls_Content = String.Format(LOG_DEFINE, ls_Now, as_Method, ai_Type.ToString, TGlobal.ConvertStringToXML(as_Content))
         WriteToFile(TSafeCert.GetPath & "\dbtool_info" & Const_LogExt, ls_Content)
 
         ' Entries are sent to the server only after RecordLogonInfo has set a user id. Before that
@@ -143,8 +140,7 @@ Module modGlobal
         Dim ls_Content As String, ls_Now As String
         '本地记录
         ls_Now = Now.ToString
-        ls_Content = LOG_DEFINE
-        ls_Content = String.Format(ls_Content, ls_Now, as_Method, ai_Type.ToString, TGlobal.ConvertStringToXML(as_Error))
+        ls_Content = String.Format(LOG_DEFINE, ls_Now, as_Method, ai_Type.ToString, TGlobal.ConvertStringToXML(as_Error))
         WriteToFile(TSafeCert.GetPath & "\dbtool_err" & Const_LogExt, ls_Content)
         '发送到服务器
         Try

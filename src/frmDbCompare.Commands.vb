@@ -199,79 +199,80 @@ Partial Public Class frmDbCompare
             Exit Sub
         End If
         Me.txtHelp.Text += "->开始比较表"
-        Dim ls1() As String, ls2 As String, ls3 As String, ls4 As String, ls5 As String, lo_DataRow As DataRow
-        Dim il1 As Integer, il2 As Integer, il3 As Integer, lo_Table1 As DataTable, lo_Table2 As DataTable
-        ls2 = ""
-        ls3 = ""
-        ls4 = ""
+        Dim lts_Same() As String, ls_Same As String, ls_db1 As String, ls_db2 As String, ls_Temp As String, ls_Sql As String, lo_DataRow As DataRow
+        Dim li_Count1 As Integer, li_Count2 As Integer, li_SameCount As Integer, lo_Table1 As DataTable, lo_Table2 As DataTable
+        ls_Same = ""
+        ls_db1 = ""
+        ls_db2 = ""
         ' The list starts with a comma so every name sits between two commas. With db1 tables A
         ' and B it becomes ",A,B,".
-        ls5 = ","
-        il1 = 0
-        il2 = 0
-        il3 = 0
+        ls_Temp = ","
+        li_Count1 = 0
+        li_Count2 = 0
+        li_SameCount = 0
         ' In sysobjects, xtype 'U' marks user tables, so views, procedures and system objects are
         ' left out here.
         For Each lo_DataRow In Me.mo_Table1.Select("xtype='U'")
-            il1 = il1 + 1
-            ls5 &= lo_DataRow("Name") & ","
+            li_Count1 = li_Count1 + 1
+            ls_Temp &= lo_DataRow("Name") & ","
         Next
 
         For Each lo_DataRow In Me.mo_Table2.Select("xtype='U'")
-            il2 = il2 + 1
+            li_Count2 = li_Count2 + 1
             ' Searching for ",Name," rather than the bare name stops "Order" from matching inside
             ' ",Orders,".
-            If InStr(1, ls5, "," & lo_DataRow("Name") & ",") = 0 Then
-                ls4 &= lo_DataRow("Name") & " "
+            If InStr(1, ls_Temp, "," & lo_DataRow("Name") & ",") = 0 Then
+                ls_db2 &= lo_DataRow("Name") & " "
             Else
-                il3 = il3 + 1
-                ls2 &= lo_DataRow("Name") & ","
+                li_SameCount = li_SameCount + 1
+                ls_Same &= lo_DataRow("Name") & ","
                 ' A shared name is removed from the db1 list, so only db1-only names are left.
                 ' With A and B in db1 and B and C in db2, this leaves ",A," and C goes to the
                 ' db2-only list.
-                ls5 = Replace(ls5, "," & lo_DataRow("Name") & ",", ",")
+                ls_Temp = Replace(ls_Temp, "," & lo_DataRow("Name") & ",", ",")
             End If
         Next
 
         ' Drops the leading comma, so ",A," becomes "A,".
-        ls3 = Microsoft.VisualBasic.Right(ls5, Len(ls5) - 1)
-        Me.txtSameTable.Text = Replace(ls2, ",", vbCrLf) & vbCrLf & "All [" & il3 & "]tables "
+        ls_db1 = Microsoft.VisualBasic.Right(ls_Temp, Len(ls_Temp) - 1)
+        Me.txtSameTable.Text = Replace(ls_Same, ",", vbCrLf) & vbCrLf & "All [" & li_SameCount & "]tables "
 
         ' The db1-only count is the db1 total minus the shared count, for example 2 - 1 = 1.
-        Me.txtdb1Table.Text = Replace(ls3, ",", vbCrLf) & vbCrLf & "All [" & il1 - il3 & "]tables "
-        Me.txtdb2Table.Text = Replace(ls4, " ", vbCrLf) & vbCrLf & "All [" & il2 - il3 & "]tables "
+        Me.txtdb1Table.Text = Replace(ls_db1, ",", vbCrLf) & vbCrLf & "All [" & li_Count1 - li_SameCount & "]tables "
+        Me.txtdb2Table.Text = Replace(ls_db2, " ", vbCrLf) & vbCrLf & "All [" & li_Count2 - li_SameCount & "]tables "
 
         ' With no shared tables, the column comparison is skipped and the differing-tables box is
         ' emptied.
-        If ls2 = "" Then
+        If ls_Same = "" Then
             Me.txtNotSameTable.Text = ""
             Me.txtHelp.Text += "[完成主题为表的比较]"
             Exit Sub
         End If
-        ls2 = Microsoft.VisualBasic.Left(ls2, Len(ls2) - 1)
-        ls1 = Split(ls2, ",")
-        ' ls5 and il2 are reused here as the report text and the count of differing tables.
-        ls5 = ""
-        il2 = 0
-        For il1 = LBound(ls1) To UBound(ls1)
-            If ls1(il1) <> "" Then
+        ls_Same = Microsoft.VisualBasic.Left(ls_Same, Len(ls_Same) - 1)
+        lts_Same = Split(ls_Same, ",")
+        ' ls_Temp and li_Count2 are reused here as the report text and the count of differing
+        ' tables.
+        ls_Temp = ""
+        li_Count2 = 0
+        For li_Count1 = LBound(lts_Same) To UBound(lts_Same)
+            If lts_Same(li_Count1) <> "" Then
                 ' The table's columns with their lengths, as CompareTwoTable reads them.
-                ls4 = "SELECT c.name AS Name, c.length AS Length FROM syscolumns c INNER JOIN sysobjects o ON c.id = o.id " & _
-                      "WHERE o.xtype = 'U' AND o.name = @p0"
+                ls_Sql = "SELECT c.name AS Name, c.length AS Length FROM syscolumns c INNER JOIN sysobjects o ON c.id = o.id " & _
+                         "WHERE o.xtype = 'U' AND o.name = @p0"
 
-                lo_Table1 = Me.mo_SqlHandle1.GetDataTableBySql(ls4, ls1(il1))
-                lo_Table2 = Me.mo_SqlHandle2.GetDataTableBySql(ls4, ls1(il1))
+                lo_Table1 = Me.mo_SqlHandle1.GetDataTableBySql(ls_Sql, lts_Same(li_Count1))
+                lo_Table2 = Me.mo_SqlHandle2.GetDataTableBySql(ls_Sql, lts_Same(li_Count1))
                 If CompareTwoTable(lo_Table1, lo_Table2) = False Then
-                    ls5 = ls5 & ls1(il1) & "::Db1--"
+                    ls_Temp = ls_Temp & lts_Same(li_Count1) & "::Db1--"
                     ' These fields are set by CompareTwoTable as a side effect, so they must be
                     ' read right after that call and before the next one.
                     If ms_FieldOneNames <> "" Then
-                        ls5 = ls5 & Space(4) & ms_FieldOneNames & ";"
+                        ls_Temp = ls_Temp & Space(4) & ms_FieldOneNames & ";"
                     End If
                     If ms_FieldTwoNames <> "" Then
-                        ls5 = ls5 & Space(4) & ms_FieldTwoNames & ";"
+                        ls_Temp = ls_Temp & Space(4) & ms_FieldTwoNames & ";"
                     End If
-                    il2 = il2 + 1
+                    li_Count2 = li_Count2 + 1
                 End If
                 lo_Table1.Dispose()
                 lo_Table1 = Nothing
@@ -279,11 +280,11 @@ Partial Public Class frmDbCompare
                 lo_Table2 = Nothing
             End If
         Next
-        Me.txtNotSameTable.Text = ls5 & vbCrLf & " all is " & il2 & " different tables"
+        Me.txtNotSameTable.Text = ls_Temp & vbCrLf & " all is " & li_Count2 & " different tables"
         Me.txtHelp.Text += "[完成主题为表的比较]"
     End Sub
 
-    Private Function CompareTwoTable(ByVal ao_mo_Table1 As DataTable, ByVal ao_mo_Table2 As DataTable) As Boolean
+    Private Function CompareTwoTable(ByVal ao_Table1 As DataTable, ByVal ao_Table2 As DataTable) As Boolean
         Dim lo_DataRow As DataRow, ls_str As String
         ' Reset on every call so names from the previous table are not carried over.
         Me.ms_FieldOneNames = ""
@@ -291,10 +292,10 @@ Partial Public Class frmDbCompare
         ' Entries take the form " Name(Length); ", and the leading space lets each match start at
         ' a name boundary. Columns a(4) and b(8) give " a(4); b(8); ".
         ls_str = " "
-        For Each lo_DataRow In ao_mo_Table1.Rows
+        For Each lo_DataRow In ao_Table1.Rows
             ls_str = ls_str & lo_DataRow("Name") & "(" & CStr(lo_DataRow("Length")) & "); "
         Next
-        For Each lo_DataRow In ao_mo_Table2.Rows
+        For Each lo_DataRow In ao_Table2.Rows
             If InStr(1, ls_str, " " & lo_DataRow("Name") & "(" & CStr(lo_DataRow("Length")) & "); ") = 0 Then
                 Me.ms_FieldTwoNames = Me.ms_FieldTwoNames & lo_DataRow("Name") & "(" & CStr(lo_DataRow("Length")) & "); "
             Else

@@ -12,82 +12,79 @@ Partial Public Class frmDbCompare
         txtEditFieldSql.Text = ""
         If Not mb_Connected Then Exit Sub
         txtHelp.Text &= "Ёя.ЩњГЩБэБрМ­SQLгяОф......" & vbCrLf
-        Dim TmpName1 As String = "", TmpName2 As String = "", TmpString As String = ""
-        Dim sCodeString As String = ""
-        Dim TmpRow1 As DataRow, TmpRow2 As DataRow
-        Dim TmpI As Int32 = 0, TmpI1 As Int32 = 0, TmpI2 As Int32 = 0
+        Dim ls_SameNames As String = "", ls_db1Names As String = "", ls_db2Names As String = ""
+        Dim ls_Temp As String = ""
+        Dim lo_Row1 As DataRow, lo_Row2 As DataRow
+        Dim li_Index As Int32 = 0
 
-        sCodeString = " ТыЪРОЃОЎаС"
+        ls_Temp = " ТыЪРОЃОЎаС"
 
         ' Collects database 1 names of tables and views, each followed by the marker string, so a
         ' name can be found later by searching for it with markers on both sides; the list starts
         ' with a space and the marker, so the first name has one before it too. Views are
-        ' counted here as well as user tables.
-        For Each TmpRow1 In mo_Table1.Select("type='U' OR type='V'")
-            TmpI1 += 1
-            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
+        ' listed here as well as user tables.
+        For Each lo_Row1 In mo_Table1.Select("type='U' OR type='V'")
+            ls_Temp &= lo_Row1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='U' OR type='V'")
-            TmpI2 += 1
+        For Each lo_Row2 In mo_Table2.Select("type='U' OR type='V'")
             ' InStr returns 0 when the name is absent. Names found only in database 2 go to
-            ' TmpString. Names in both go to TmpName1 as a space-separated list.
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
+            ' ls_db2Names. Names in both go to ls_SameNames as a space-separated list.
+            If InStr(1, ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                ls_db2Names &= lo_Row2("name") & "ТыЪРОЃОЎаС"
             Else
-                TmpI += 1
-                TmpName1 &= TmpRow2("name") & " "
+                ls_SameNames &= lo_Row2("name") & " "
                 ' Each name found in both is cut out of the database 1 list and replaced by one
                 ' marker, so its neighbours keep theirs and the remainder holds only names missing
                 ' from database 2.
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
+                ls_Temp = Replace(ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
         ' Drops the first character. The rest is the list of database 1 names not matched in
         ' database 2.
-        TmpName2 = Strings.Right(sCodeString, Len(sCodeString) - 1)
+        ls_db1Names = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
 
-        Dim TmpString2 As String
+        Dim ls_Script As String
 
         txtHelp.Text &= "  Ёё.ЩњГЩНЈБэSQLгяОф......" & vbCrLf
-        TmpString2 = "--БэжЦзїROWSGUIDCOLЪє--" & vbCrLf
+        ls_Script = "--БэжЦзїROWSGUIDCOLЪє--" & vbCrLf
         ' When checked, database 2 is the source: scripts come from handle 2 and cover objects
         ' that exist only there. Otherwise database 1 is the source.
         If chkType.Checked Then
-            txtCreateTableSql.Text = TmpString2 & mo_SqlHandle2.GetCreateTableSql(TmpString)
+            txtCreateTableSql.Text = ls_Script & mo_SqlHandle2.GetCreateTableSql(ls_db2Names)
         Else
-            txtCreateTableSql.Text = TmpString2 & mo_SqlHandle1.GetCreateTableSql(TmpName2)
+            txtCreateTableSql.Text = ls_Script & mo_SqlHandle1.GetCreateTableSql(ls_db1Names)
         End If
-        If TmpName1 <> "" Then
+        If ls_SameNames <> "" Then
             txtHelp.Text &= "  Ёё.ЩњГЩБэаТдізжЖЮSQLгяОф......" & vbCrLf
-            TmpString2 = "--ЛљЕафЖЎцБэЃЌзЊЖЈЙ§ћЃЌзЊЖЈЙ§ћЃЌЭтMapИФБф--" & vbCrLf
-            ' TmpName1 ends with a space, so Split yields a trailing empty element, which the
+            ls_Script = "--ЛљЕафЖЎцБэЃЌзЊЖЈЙ§ћЃЌзЊЖЈЙ§ћЃЌЭтMapИФБф--" & vbCrLf
+            ' ls_SameNames ends with a space, so Split yields a trailing empty element, which the
             ' check below skips.
-            Dim TmpAry() As String = Split(TmpName1)
-            For TmpI = LBound(TmpAry) To UBound(TmpAry)
-                If TmpAry(TmpI) <> "" Then
+            Dim lts_SameNames() As String = Split(ls_SameNames)
+            For li_Index = LBound(lts_SameNames) To UBound(lts_SameNames)
+                If lts_SameNames(li_Index) <> "" Then
                     ' TOP 0 with a false WHERE returns the column structure with no rows, which is
                     ' all the comparison needs.
-                    Dim TmpSql As String = "Select top 0 * From " & TmpAry(TmpI) & " Collate Chinese_PRC_CI_AS Where 1=2"
+                    Dim ls_Sql As String = "Select top 0 * From " & lts_SameNames(li_Index) & " Collate Chinese_PRC_CI_AS Where 1=2"
                     If chkType.Checked Then
                         ' The source database's handle compares its own definition against the
                         ' other side's columns.
-                        Dim Tmpdt As DataTable = mo_SqlHandle1.GetDataTableBySql(TmpSql)
-                        TmpString2 &= mo_SqlHandle2.CompareTwoTableSql(TmpAry(TmpI), Tmpdt)
+                        Dim lo_Table As DataTable = mo_SqlHandle1.GetDataTableBySql(ls_Sql)
+                        ls_Script &= mo_SqlHandle2.CompareTwoTableSql(lts_SameNames(li_Index), lo_Table)
                     Else
-                        Dim Tmpdt As DataTable = mo_SqlHandle2.GetDataTableBySql(TmpSql)
-                        TmpString2 &= mo_SqlHandle1.CompareTwoTableSql(TmpAry(TmpI), Tmpdt)
+                        Dim lo_Table As DataTable = mo_SqlHandle2.GetDataTableBySql(ls_Sql)
+                        ls_Script &= mo_SqlHandle1.CompareTwoTableSql(lts_SameNames(li_Index), lo_Table)
                     End If
                 End If
             Next
-            txtNewFieldSql.Text = TmpString2
+            txtNewFieldSql.Text = ls_Script
             txtHelp.Text &= "  Ёё.ЩњГЩБэИФБфзжЖЮSQLгяОф......" & vbCrLf
-            TmpString2 = "--ИФБфзжЖЮФЌШЯжЕЃЌLenЕШЃЌЗДЩњаЭ--"
+            ls_Script = "--ИФБфзжЖЮФЌШЯжЕЃЌLenЕШЃЌЗДЩњаЭ--"
             If chkType.Checked Then
                 ' Takes the whole space-separated list of shared names at once.
-                txtEditFieldSql.Text = TmpString2 & mo_SqlHandle2.CompareTableUpdateSql(TmpName1, mo_SqlHandle1)
+                txtEditFieldSql.Text = ls_Script & mo_SqlHandle2.CompareTableUpdateSql(ls_SameNames, mo_SqlHandle1)
             Else
-                txtEditFieldSql.Text = TmpString2 & mo_SqlHandle1.CompareTableUpdateSql(TmpName1, mo_SqlHandle2)
+                txtEditFieldSql.Text = ls_Script & mo_SqlHandle1.CompareTableUpdateSql(ls_SameNames, mo_SqlHandle2)
             End If
         End If
         txtHelp.Text &= "  Ёё.БэБрМ­SQLжДааЭъБЯ......" & vbCrLf
@@ -103,52 +100,49 @@ Partial Public Class frmDbCompare
         txtViewSql.Text = ""
         If Not mb_Connected Then Exit Sub
         txtHelp.Text &= "Ёя.ЩњГЩЪгЭМБрМ­SQLгяОф......" & vbCrLf
-        Dim TmpName1 As String = "", TmpName2 As String = "", TmpString As String = ""
-        Dim sCodeString As String = ""
-        Dim TmpRow1 As DataRow, TmpRow2 As DataRow
-        Dim TmpI As Int32 = 0, TmpI1 As Int32 = 0, TmpI2 As Int32 = 0
-        Dim TmpArr() As String
-        Dim Tmpdt1, Tmpdt2 As DataTable
+        Dim ls_SameNames As String = "", ls_db1Names As String = "", ls_db2Names As String = ""
+        Dim ls_Temp As String = ""
+        Dim lo_Row1 As DataRow, lo_Row2 As DataRow
+        Dim li_Index As Int32 = 0
+        Dim lts_SameNames() As String
+        Dim lo_Table1, lo_Table2 As DataTable
 
-        sCodeString = " ТыЪРОЃОЎаС"
+        ls_Temp = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='V'")
-            TmpI1 += 1
-            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row1 In mo_Table1.Select("type='V'")
+            ls_Temp &= lo_Row1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='V'")
-            TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row2 In mo_Table2.Select("type='V'")
+            If InStr(1, ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                ls_db2Names &= lo_Row2("name") & "ТыЪРОЃОЎаС"
             Else
-                TmpI += 1
-                TmpName1 &= TmpRow2("name") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
+                ls_SameNames &= lo_Row2("name") & " "
+                ls_Temp = Replace(ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
-        TmpName2 = Strings.Right(sCodeString, Len(sCodeString) - 1)
+        ls_db1Names = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
         ' Reused below to collect the names of shared views whose columns differ.
-        sCodeString = ""
+        ls_Temp = ""
 
-        If TmpName1 <> "" Then
+        If ls_SameNames <> "" Then
             ' Trims the trailing space before splitting.
-            TmpName1 = Strings.Left(TmpName1, Len(TmpName1) - 1)
-            TmpArr = Split(TmpName1)
-            For TmpI = LBound(TmpArr) To UBound(TmpArr)
-                If TmpArr(TmpI) <> "" Then
-                    Dim sSql As String = "Select top 0 * From " & TmpArr(TmpI) & " Collate Chinese_PRC_CI_AS Where 1=2"
-                    Tmpdt1 = mo_SqlHandle1.GetDataTableBySql(sSql)
-                    Tmpdt2 = mo_SqlHandle2.GetDataTableBySql(sSql)
+            ls_SameNames = Strings.Left(ls_SameNames, Len(ls_SameNames) - 1)
+            lts_SameNames = Split(ls_SameNames)
+            For li_Index = LBound(lts_SameNames) To UBound(lts_SameNames)
+                If lts_SameNames(li_Index) <> "" Then
+                    Dim ls_Sql As String = "Select top 0 * From " & lts_SameNames(li_Index) & " Collate Chinese_PRC_CI_AS Where 1=2"
+                    lo_Table1 = mo_SqlHandle1.GetDataTableBySql(ls_Sql)
+                    lo_Table2 = mo_SqlHandle2.GetDataTableBySql(ls_Sql)
                     ' Views are compared only by their result columns, not by their definition
                     ' text.
-                    If Not CompareTwoTable(Tmpdt1, Tmpdt2) Then
-                        sCodeString &= TmpArr(TmpI) & ","
+                    If Not CompareTwoTable(lo_Table1, lo_Table2) Then
+                        ls_Temp &= lts_SameNames(li_Index) & ","
                     End If
                     ' Both tables are disposed after each view, so only one pair is held at a
                     ' time.
-                    Tmpdt1.Dispose() : Tmpdt1 = Nothing
-                    Tmpdt2.Dispose() : Tmpdt2 = Nothing
+                    lo_Table1.Dispose() : lo_Table1 = Nothing
+                    lo_Table2.Dispose() : lo_Table2 = Nothing
                 End If
             Next
         End If
@@ -156,9 +150,9 @@ Partial Public Class frmDbCompare
         If chkType.Checked Then
             ' Views to recreate are the missing ones plus the changed ones. The missing-name list
             ' is joined to the changed-name list without any separator between them.
-            txtViewSql.Text = mo_SqlHandle2.GetCreateViewSql(TmpString & sCodeString)
+            txtViewSql.Text = mo_SqlHandle2.GetCreateViewSql(ls_db2Names & ls_Temp)
         Else
-            txtViewSql.Text = mo_SqlHandle1.GetCreateViewSql(TmpName2 & sCodeString)
+            txtViewSql.Text = mo_SqlHandle1.GetCreateViewSql(ls_db1Names & ls_Temp)
         End If
         txtHelp.Text &= "  Ёё.ЪгЭМБрМ­SQLжДааЭъБЯ......" & vbCrLf
     End Sub
@@ -171,48 +165,45 @@ Partial Public Class frmDbCompare
         txtProcSql.Text = ""
         If Not mb_Connected Then Exit Sub
         txtHelp.Text &= "Ёя.ЩњГЩДцДЂЙ§ЪББрМ­SQLгяОф......" & vbCrLf
-        Dim TmpName1 As String = "", TmpName2 As String = "", TmpString As String = ""
-        Dim sCodeString As String = ""
-        Dim TmpRow1 As DataRow, TmpRow2 As DataRow
-        Dim TmpI As Int32 = 0, TmpI1 As Int32 = 0, TmpI2 As Int32 = 0
-        Dim TmpArr() As String
-        Dim Tmpstring1, Tmpstring2 As String
+        Dim ls_SameNames As String = "", ls_db1Names As String = "", ls_db2Names As String = ""
+        Dim ls_Temp As String = ""
+        Dim lo_Row1 As DataRow, lo_Row2 As DataRow
+        Dim li_Index As Int32 = 0
+        Dim lts_SameNames() As String
+        Dim ls_Sql1, ls_Sql2 As String
 
-        sCodeString = " ТыЪРОЃОЎаС"
+        ls_Temp = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='P'")
-            TmpI1 += 1
-            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row1 In mo_Table1.Select("type='P'")
+            ls_Temp &= lo_Row1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='P'")
-            TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row2 In mo_Table2.Select("type='P'")
+            If InStr(1, ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                ls_db2Names &= lo_Row2("name") & "ТыЪРОЃОЎаС"
             Else
-                TmpI += 1
-                TmpName1 &= TmpRow2("name") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
+                ls_SameNames &= lo_Row2("name") & " "
+                ls_Temp = Replace(ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
-        TmpName2 = Strings.Right(sCodeString, Len(sCodeString) - 1)
+        ls_db1Names = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
         ' Reused below to hold the full create scripts of changed procedures, not names.
-        sCodeString = ""
+        ls_Temp = ""
 
-        If TmpName1 <> "" Then
-            TmpName1 = Strings.Left(TmpName1, Len(TmpName1) - 1)
-            TmpArr = Split(TmpName1)
-            For TmpI = LBound(TmpArr) To UBound(TmpArr)
-                If TmpArr(TmpI) <> "" Then
-                    Tmpstring1 = mo_SqlHandle1.GetCreateProcSql(TmpArr(TmpI))
-                    Tmpstring2 = mo_SqlHandle2.GetCreateProcSql(TmpArr(TmpI))
+        If ls_SameNames <> "" Then
+            ls_SameNames = Strings.Left(ls_SameNames, Len(ls_SameNames) - 1)
+            lts_SameNames = Split(ls_SameNames)
+            For li_Index = LBound(lts_SameNames) To UBound(lts_SameNames)
+                If lts_SameNames(li_Index) <> "" Then
+                    ls_Sql1 = mo_SqlHandle1.GetCreateProcSql(lts_SameNames(li_Index))
+                    ls_Sql2 = mo_SqlHandle2.GetCreateProcSql(lts_SameNames(li_Index))
                     ' Procedures count as changed when their generated create script text differs
                     ' in any way. The source side's script is kept.
-                    If Tmpstring1 <> Tmpstring2 Then
+                    If ls_Sql1 <> ls_Sql2 Then
                         If chkType.Checked = True Then
-                            sCodeString &= Tmpstring2
+                            ls_Temp &= ls_Sql2
                         Else
-                            sCodeString &= Tmpstring1
+                            ls_Temp &= ls_Sql1
                         End If
                     End If
                 End If
@@ -222,9 +213,9 @@ Partial Public Class frmDbCompare
         If chkType.Checked Then
             ' Create scripts for missing procedures come first, followed by scripts for changed
             ' ones.
-            txtProcSql.Text = mo_SqlHandle2.GetCreateProcSql(TmpString) & sCodeString
+            txtProcSql.Text = mo_SqlHandle2.GetCreateProcSql(ls_db2Names) & ls_Temp
         Else
-            txtProcSql.Text = mo_SqlHandle1.GetCreateProcSql(TmpName2) & sCodeString
+            txtProcSql.Text = mo_SqlHandle1.GetCreateProcSql(ls_db1Names) & ls_Temp
         End If
         txtHelp.Text &= "  Ёё.ДцДЂЙ§ЪББрМ­SQLжДааЭъБЯ......" & vbCrLf
     End Sub
@@ -237,47 +228,44 @@ Partial Public Class frmDbCompare
         txtFuncSql.Text = ""
         If Not mb_Connected Then Exit Sub
         txtHelp.Text &= "Ёя.ЩњГЩКЏЪ§БрМ­SQLгяОф......" & vbCrLf
-        Dim TmpName1 As String = "", TmpName2 As String = "", TmpString As String = ""
-        Dim sCodeString As String = ""
-        Dim TmpRow1 As DataRow, TmpRow2 As DataRow
-        Dim TmpI As Int32 = 0, TmpI1 As Int32 = 0, TmpI2 As Int32 = 0
-        Dim TmpArr() As String
-        Dim Tmpstring1, Tmpstring2 As String
+        Dim ls_SameNames As String = "", ls_db1Names As String = "", ls_db2Names As String = ""
+        Dim ls_Temp As String = ""
+        Dim lo_Row1 As DataRow, lo_Row2 As DataRow
+        Dim li_Index As Int32 = 0
+        Dim lts_SameNames() As String
+        Dim ls_Sql1, ls_Sql2 As String
 
-        sCodeString = " ТыЪРОЃОЎаС"
+        ls_Temp = " ТыЪРОЃОЎаС"
 
-        For Each TmpRow1 In mo_Table1.Select("type='FN'")
-            TmpI1 += 1
-            sCodeString &= TmpRow1("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row1 In mo_Table1.Select("type='FN'")
+            ls_Temp &= lo_Row1("name") & "ТыЪРОЃОЎаС"
         Next
-        For Each TmpRow2 In mo_Table2.Select("type='FN'")
-            TmpI2 += 1
-            If InStr(1, sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС") = 0 Then
-                TmpString &= TmpRow2("name") & "ТыЪРОЃОЎаС"
+        For Each lo_Row2 In mo_Table2.Select("type='FN'")
+            If InStr(1, ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС") = 0 Then
+                ls_db2Names &= lo_Row2("name") & "ТыЪРОЃОЎаС"
             Else
-                TmpI += 1
-                TmpName1 &= TmpRow2("name") & " "
-                sCodeString = Replace(sCodeString, "ТыЪРОЃОЎаС" & TmpRow2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
+                ls_SameNames &= lo_Row2("name") & " "
+                ls_Temp = Replace(ls_Temp, "ТыЪРОЃОЎаС" & lo_Row2("name") & "ТыЪРОЃОЎаС", "ТыЪРОЃОЎаС")
             End If
         Next
 
-        TmpName2 = Strings.Right(sCodeString, Len(sCodeString) - 1)
-        sCodeString = ""
+        ls_db1Names = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
+        ls_Temp = ""
 
-        If TmpName1 <> "" Then
-            TmpName1 = Strings.Left(TmpName1, Len(TmpName1) - 1)
-            TmpArr = Split(TmpName1)
-            For TmpI = LBound(TmpArr) To UBound(TmpArr)
-                If TmpArr(TmpI) <> "" Then
-                    Tmpstring1 = mo_SqlHandle1.GetCreateFuncSql(TmpArr(TmpI))
-                    Tmpstring2 = mo_SqlHandle2.GetCreateFuncSql(TmpArr(TmpI))
+        If ls_SameNames <> "" Then
+            ls_SameNames = Strings.Left(ls_SameNames, Len(ls_SameNames) - 1)
+            lts_SameNames = Split(ls_SameNames)
+            For li_Index = LBound(lts_SameNames) To UBound(lts_SameNames)
+                If lts_SameNames(li_Index) <> "" Then
+                    ls_Sql1 = mo_SqlHandle1.GetCreateFuncSql(lts_SameNames(li_Index))
+                    ls_Sql2 = mo_SqlHandle2.GetCreateFuncSql(lts_SameNames(li_Index))
                     ' Functions follow the same rule as procedures: any difference in script text
                     ' marks them as changed.
-                    If Tmpstring1 <> Tmpstring2 Then
+                    If ls_Sql1 <> ls_Sql2 Then
                         If chkType.Checked = True Then
-                            sCodeString &= Tmpstring2
+                            ls_Temp &= ls_Sql2
                         Else
-                            sCodeString &= Tmpstring1
+                            ls_Temp &= ls_Sql1
                         End If
                     End If
                 End If
@@ -285,9 +273,9 @@ Partial Public Class frmDbCompare
         End If
 
         If chkType.Checked Then
-            txtFuncSql.Text = mo_SqlHandle2.GetCreateFuncSql(TmpString) & sCodeString
+            txtFuncSql.Text = mo_SqlHandle2.GetCreateFuncSql(ls_db2Names) & ls_Temp
         Else
-            txtFuncSql.Text = mo_SqlHandle1.GetCreateFuncSql(TmpName2) & sCodeString
+            txtFuncSql.Text = mo_SqlHandle1.GetCreateFuncSql(ls_db1Names) & ls_Temp
         End If
         txtHelp.Text &= "  Ёё.КЏЪ§БрМ­SQLжДааЭъБЯ......" & vbCrLf
     End Sub

@@ -19,63 +19,57 @@ Partial Public Class frmDbCompare
 
         txtHelp.Text &= "现有触发器："
 
-        Dim tabTriggerNames1 As String = ""
-        Dim tabTriggerNames2 As String = ""
-        Dim tabTriggerNames1Insert As String = ""
-        Dim tabTriggerInsertSql As String = ""
+        Dim ls_SameNames As String = ""
+        Dim ls_db2Names As String = ""
+        Dim ls_db1Names As String = ""
+        Dim ls_Temp As String = ""
 
-        Dim ta As Int32 = 0
-        Dim tb As Int32 = 0
-
-        Dim nDistinctCount As Int32 = 0
+        Dim li_Index As Int32 = 0
 
         ' Collects the names of the first table's triggers, one per line, each after a tab and
         ' ending in ";".
         For Each row As DataRow In mo_Table1.Select("xtype='TR'")
-            ta += 1
-            tabTriggerInsertSql &= vbTab & row("name") & ";" & vbCrLf
+            ls_Temp &= vbTab & row("name") & ";" & vbCrLf
         Next
 
         For Each row As DataRow In mo_Table2.Select("xtype='TR'")
 
-            tb += 1
             ' A trigger counts as present in both when the collected names contain a tab, its name
             ' and ";".
-            If InStr(1, tabTriggerInsertSql, vbTab & row("name") & ";") = 0 Then
-                tabTriggerNames2 &= row("name") & ";"
+            If InStr(1, ls_Temp, vbTab & row("name") & ";") = 0 Then
+                ls_db2Names &= row("name") & ";"
             Else
-                nDistinctCount += 1
-                tabTriggerNames1 &= row("name") & ";"
+                ls_SameNames &= row("name") & ";"
                 ' Overwrites the matched marker so a repeated name in the second table cannot
-                ' match again and goes to tabTriggerNames2.
-                tabTriggerInsertSql = Replace(tabTriggerInsertSql, vbTab & row("name") & ";", vbTab & "[DELETED];")
+                ' match again and goes to ls_db2Names.
+                ls_Temp = Replace(ls_Temp, vbTab & row("name") & ";", vbTab & "[DELETED];")
             End If
         Next row
 
         ' Drops the first character, then reuses the buffer for changed triggers.
-        tabTriggerNames1Insert = Mid(tabTriggerInsertSql, 2)
-        tabTriggerInsertSql = ""
+        ls_db1Names = Mid(ls_Temp, 2)
+        ls_Temp = ""
 
 
-        If tabTriggerNames1 <> "" Then
+        If ls_SameNames <> "" Then
 
             ' Strips the trailing ";" so Split yields no empty final name.
-            tabTriggerNames1 = Strings.Left(tabTriggerNames1, Len(tabTriggerNames1) - 1)
-            Dim rows1() As String = Split(tabTriggerNames1, ";")
-            Dim triggerSql1 As String
-            Dim triggerSql2 As String
+            ls_SameNames = Strings.Left(ls_SameNames, Len(ls_SameNames) - 1)
+            Dim lts_SameNames() As String = Split(ls_SameNames, ";")
+            Dim ls_Sql1 As String
+            Dim ls_Sql2 As String
 
-            For ta = LBound(rows1) To UBound(rows1)
-                If rows1(ta) <> "" Then
-                    triggerSql1 = mo_SqlHandle1.GetCreateTriggerSql(rows1(ta))
-                    triggerSql2 = mo_SqlHandle2.GetCreateTriggerSql(rows1(ta))
+            For li_Index = LBound(lts_SameNames) To UBound(lts_SameNames)
+                If lts_SameNames(li_Index) <> "" Then
+                    ls_Sql1 = mo_SqlHandle1.GetCreateTriggerSql(lts_SameNames(li_Index))
+                    ls_Sql2 = mo_SqlHandle2.GetCreateTriggerSql(lts_SameNames(li_Index))
                     ' Only names whose definitions differ are added; chkType picks the second
                     ' database's version when checked.
-                    If triggerSql1 <> triggerSql2 Then
+                    If ls_Sql1 <> ls_Sql2 Then
                         If chkType.Checked Then
-                            tabTriggerInsertSql &= triggerSql2
+                            ls_Temp &= ls_Sql2
                         Else
-                            tabTriggerInsertSql &= triggerSql1
+                            ls_Temp &= ls_Sql1
                         End If
                     End If
                 End If
@@ -83,9 +77,9 @@ Partial Public Class frmDbCompare
         End If
 
         If chkType.Checked Then
-            txtTriggerSql.Text = mo_SqlHandle2.GetCreateTriggerSql(tabTriggerNames2) & tabTriggerInsertSql
+            txtTriggerSql.Text = mo_SqlHandle2.GetCreateTriggerSql(ls_db2Names) & ls_Temp
         Else
-            txtTriggerSql.Text = mo_SqlHandle1.GetCreateTriggerSql(tabTriggerNames1Insert) & tabTriggerInsertSql
+            txtTriggerSql.Text = mo_SqlHandle1.GetCreateTriggerSql(ls_db1Names) & ls_Temp
         End If
 
         txtHelp.Text &= "*完成。"

@@ -16,9 +16,9 @@ Partial Public Class frmDbCompare
         If mb_Connected = False Then Exit Sub
 
         txtHelp.Text &= "触发器比较开始" & vbCrLf
-        Dim ls_1Trigger As String = ""
+        Dim ls_Same As String = ""
         Dim ls_db1 As String = ""
-        Dim ls_SameTrigger As String = ""
+        Dim ls_db2 As String = ""
         Dim ls_Temp As String = ","
         Dim li_db1 As Integer = 0
         Dim li_db2 As Integer = 0
@@ -40,10 +40,10 @@ Partial Public Class frmDbCompare
             ' Names are wrapped in commas on both sides, so a name that is part of another (e.g.
             ' "trg" inside "trg_a") does not count as a match.
             If InStr(1, ls_Temp, "," & lo_Row("name") & ",") = 0 Then
-                ls_SameTrigger = ls_SameTrigger & lo_Row("name") & ","
+                ls_db2 = ls_db2 & lo_Row("name") & ","
             Else
                 li_same = li_same + 1
-                ls_1Trigger = ls_1Trigger & lo_Row("name") & ","
+                ls_Same = ls_Same & lo_Row("name") & ","
                 ' Taking a shared name out of ls_Temp leaves only the triggers found in the first
                 ' database alone. For example, with A,B,C in the first and B,C,D in the second,
                 ' ",A," is left.
@@ -53,36 +53,36 @@ Partial Public Class frmDbCompare
         ' Drops the leading comma, also when the second database has no triggers.
         ls_db1 = Strings.Right(ls_Temp, Len(ls_Temp) - 1)
 
-        txtSameTrigger.Text = Replace(ls_1Trigger, ",", vbCrLf) & vbCrLf & "数量:" & li_same & "个"
+        txtSameTrigger.Text = Replace(ls_Same, ",", vbCrLf) & vbCrLf & "数量:" & li_same & "个"
         ' Shared names were counted in both totals. In the A,B,C / B,C,D example, 3 - 2 = 1
-        ' trigger is only in the first and 4... rather 3 - 2 = 1 is only in the second.
+        ' trigger is only in the first and 3 - 2 = 1 only in the second.
         txtdb1Trigger.Text = Replace(ls_db1, ",", vbCrLf) & vbCrLf & "数量:" & (li_db1 - li_same) & "个"
-        txtdb2Trigger.Text = Replace(ls_SameTrigger, ",", vbCrLf) & vbCrLf & "数量:" & (li_db2 - li_same) & "个"
+        txtdb2Trigger.Text = Replace(ls_db2, ",", vbCrLf) & vbCrLf & "数量:" & (li_db2 - li_same) & "个"
 
         ' With no shared triggers, the mismatch box is emptied and the method ends here.
-        If ls_1Trigger = "" Then
+        If ls_Same = "" Then
             txtNotSameTrigger.Text = ""
             txtHelp.Text &= "触发器比较结束" & vbCrLf
             Exit Sub
         End If
         ' Removes the trailing comma so Split does not return an empty last element. The empty
         ' check below still skips any empty entries.
-        ls_1Trigger = Strings.Left(ls_1Trigger, Len(ls_1Trigger) - 1)
-        Dim ls_Trigger As String() = Split(ls_1Trigger, ",")
+        ls_Same = Strings.Left(ls_Same, Len(ls_Same) - 1)
+        Dim lts_Same As String() = Split(ls_Same, ",")
         Dim ls_SqlText1 As String, ls_SqlText2 As String
 
         ls_Temp = ""
         ' li_db1 and li_db2 are reused here as the loop index and the mismatch count. Their
         ' earlier totals are no longer needed.
         li_db2 = 0
-        For li_db1 = LBound(ls_Trigger) To UBound(ls_Trigger)
-            If ls_Trigger(li_db1) <> "" Then
-                ls_SqlText1 = mo_SqlHandle1.GetCreateTriggerSql(ls_Trigger(li_db1))
-                ls_SqlText2 = mo_SqlHandle2.GetCreateTriggerSql(ls_Trigger(li_db1))
+        For li_db1 = LBound(lts_Same) To UBound(lts_Same)
+            If lts_Same(li_db1) <> "" Then
+                ls_SqlText1 = mo_SqlHandle1.GetCreateTriggerSql(lts_Same(li_db1))
+                ls_SqlText2 = mo_SqlHandle2.GetCreateTriggerSql(lts_Same(li_db1))
                 ' Scripts are compared as exact strings, so any difference in whitespace or letter
                 ' case counts as a mismatch.
                 If ls_SqlText1 <> ls_SqlText2 Then
-                    ls_Temp = ls_Temp & ls_Trigger(li_db1) & vbCrLf
+                    ls_Temp = ls_Temp & lts_Same(li_db1) & vbCrLf
                     li_db2 = li_db2 + 1
                 End If
             End If

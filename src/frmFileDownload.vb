@@ -56,7 +56,7 @@ Public Class frmFileDownload
             lo_Client.DownloadData(Me.ms_Url)
             Dim li_RemainingBytes As Integer
             Dim li_TotalBytes As Integer
-            Dim li_ByteBuffer As Integer
+            Dim li_ReadBytes As Integer
             Dim lo_NewFileStream As FileStream
             Dim lo_ReadStream As StreamReader
             Dim byteBuffer() As Byte
@@ -67,14 +67,14 @@ Public Class frmFileDownload
             ' 0.
             ReDim byteBuffer(li_TotalBytes)
             li_RemainingBytes = byteBuffer.Length
-            li_ByteBuffer = 0
+            li_ReadBytes = 0
             Dim li_ActualData As Integer
             While li_TotalBytes > 0
-                li_ActualData = lo_Stream.Read(byteBuffer, li_ByteBuffer, li_RemainingBytes)
+                li_ActualData = lo_Stream.Read(byteBuffer, li_ReadBytes, li_RemainingBytes)
                 If li_ActualData = 0 Then
                     Exit While
                 Else
-                    li_ByteBuffer += li_ActualData
+                    li_ReadBytes += li_ActualData
                     li_RemainingBytes -= li_ActualData
                     Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value += li_ActualData))
                 End If
@@ -82,7 +82,7 @@ Public Class frmFileDownload
             Me.Invoke(New MethodInvoker(AddressOf SetSaveFile))
             ' Create empties a file that is already there, so none of its old bytes stay behind.
             lo_NewFileStream = New FileStream(Me.ms_File, FileMode.Create, FileAccess.Write)
-            lo_NewFileStream.Write(byteBuffer, 0, li_ByteBuffer)
+            lo_NewFileStream.Write(byteBuffer, 0, li_ReadBytes)
             lo_NewFileStream.Close()
             lo_ReadStream.Close()
             Me.Invoke(New MethodInvoker(Sub() Me.ProgressBar1.Value = Me.ProgressBar1.Maximum))

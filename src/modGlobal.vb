@@ -16,7 +16,7 @@ Module modGlobal
     Public Declare Function InternetGetConnectedState Lib "wininet" (ByRef lpdwFlags _
     As Long, ByVal dwReserved As Long) As Long
 
-    Public Function IsConneted() As Boolean
+    Public Function IsConnected() As Boolean
         Dim lb_Ret As Boolean
         Try
             lb_Ret = False
@@ -236,9 +236,9 @@ Module modGlobal
 
     Private Function GetSystemInfo() As String
         '获取计算机信息
-        Dim log_SysInfo As XmlDocument = New XmlDocument()
+        Dim lo_SysInfo As XmlDocument = New XmlDocument()
         Dim ls_Help As String
-        log_SysInfo.LoadXml(My.Resources.DbToolClientInfo)
+        lo_SysInfo.LoadXml(My.Resources.DbToolClientInfo)
 
         '网卡信息
         Dim loXmlElement As Xml.XmlElement
@@ -259,7 +259,7 @@ Module modGlobal
 
         ' The resource must contain "network" and "system" children; otherwise SetAttribute is
         ' called on Nothing and throws. RecordLogonInfo catches that.
-        loXmlElement = log_SysInfo.DocumentElement.SelectSingleNode("network")
+        loXmlElement = lo_SysInfo.DocumentElement.SelectSingleNode("network")
         loXmlElement.SetAttribute("hostname", ls_HostName)
         loXmlElement.SetAttribute("ipaddress", ls_Help)
         loXmlElement.SetAttribute("uuidboard", TSafeCert.GetBoardSn())
@@ -267,10 +267,10 @@ Module modGlobal
         loXmlElement.SetAttribute("uuiddisk", TSafeCert.GetDiskSn())
         loXmlElement.SetAttribute("mac", TSafeCert.GetMacAddress())
 
-        loXmlElement = log_SysInfo.DocumentElement.SelectSingleNode("system")
+        loXmlElement = lo_SysInfo.DocumentElement.SelectSingleNode("system")
         TSafeCert.SetComputerSystemInfo(loXmlElement)
 
-        Return log_SysInfo.OuterXml
+        Return lo_SysInfo.OuterXml
 
     End Function
 
